@@ -1,0 +1,51 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 枠線なしToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 背景の有無ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 背景ありToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 背景なしToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripLabel2 As ToolStripLabel
+    Friend WithEvents ボタン出来高編集 As ToolStripDropDownButton
+    Friend WithEvents 出来高曲線を編集するToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 出来高曲線をクリアToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ボタン進捗 As ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem28 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem29 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As ToolStripSeparator
+    Friend WithEvents 進捗線の挿入ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 進捗線を編集ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 進捗線をクリアToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton3 As ToolStripDropDownButton
+    Friend WithEvents ToolStripDropDownButton2 As ToolStripButton
+    Friend WithEvents CMS挿入 As ContextMenuStrip
+    Friend WithEvents To写真27 As ToolStripMenuItem
+    Friend WithEvents マイルストーンToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents スタンプToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 出来高CMSボタン As ToolStripMenuItem
+    Friend WithEvents 出来高線編集ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 出来高線クリアToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As ToolStripMenuItem
+    Friend WithEvents 進捗線編集ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 進捗線クリアToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 図形挿入ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 矢矢ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ボタン行の文字設定 As ToolStripMenuItem
+    Friend WithEvents CMS数字 As ContextMenuStrip
+    Friend WithEvents ボタンCMS数0 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数1 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数2 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数3 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数4 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数5 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数6 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数7 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数8 As ToolStripMenuItem
+    Friend WithEvents ボタンCMS数9 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As ToolStripSeparator
+    Friend WithEvents ボタンCMS数セル As ToolStripMenuItem
+    Friend WithEvents ToolStripButton18 As ToolStripButton
+    Friend WithEvents ToolStripMenuItem27 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem30 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem43 As ToolStripMenuItem
+End Class

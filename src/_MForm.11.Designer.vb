@@ -1,0 +1,53 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents T終点円 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T終点半円 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 塗りつぶしToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T端部白 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T端部黒 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents T端部透明 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox4 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripTextBox5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents テキストメモToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 図ボ5バー種 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS端部塗潰 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 行属性O背景なし As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ボタン書式コピー As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextBox7 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextBox6 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripButton15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ボタン連続 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSB印刷親 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents 印刷するToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 印刷範囲ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 印刷設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents セル結合ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ズーム200 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ズーム400 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripTextBox8 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripButton16 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton17 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 日付け区切りを設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ボタンスナップ As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents 上下スナップ2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 上下スナップ4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 上下スナップ8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 左右スナップ2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左右スナップ4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 左右スナップ8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TBタイトル名 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem41 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 枠線の有無ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 枠線ありToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

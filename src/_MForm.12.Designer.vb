@@ -1,0 +1,52 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PDF保存するToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 印刷プレビューToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents 最新版をダウンロードToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem44 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As ToolStripSeparator
+    Friend WithEvents 共有メモリの図形を貼付ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As ToolStripSeparator
+    Friend WithEvents 共有メモリクリアToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 共有メモリの図形を挿入して貼付ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator44 As ToolStripSeparator
+    Friend WithEvents 共有メモリの図形を名前をつけて保存ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 保存した図形を読込挿入ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 工程表の全体調整伸縮移動ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator49 As ToolStripSeparator
+    Friend WithEvents 全体変形伸縮移動ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 選択日数後ろ倒しToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator50 As ToolStripSeparator
+    Friend WithEvents ToolStripLabel1 As ToolStripButton
+    Friend WithEvents TSMデバッグ As ToolStripMenuItem
+    Friend WithEvents 初回起動時のチェックボックスを呼出ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator46 As ToolStripSeparator
+    Friend WithEvents ヘルプToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButton22 As ToolStripButton
+    Friend WithEvents ToolStripStatusLabel6 As ToolStripStatusLabel
+    Friend WithEvents TSプロパティラベル As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As ToolStripStatusLabel
+    Friend WithEvents ToolStripMenuItem45 As ToolStripMenuItem
+    Friend WithEvents ToolStripButton23 As ToolStripButton
+    Friend WithEvents 開くToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents 保存ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 動作リセットToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents B起動時バックする As ToolStripMenuItem
+    Friend WithEvents B起動時バックしない As ToolStripMenuItem
+    Friend WithEvents B上書時バックする As ToolStripMenuItem
+    Friend WithEvents B上書時バックしない As ToolStripMenuItem
+    Friend WithEvents 自動保存ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents B注意喚起120 As ToolStripMenuItem
+    Friend WithEvents B注意喚起60 As ToolStripMenuItem
+    Friend WithEvents B注意喚起しない As ToolStripMenuItem
+    Friend WithEvents 曜日の背景色ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator51 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator53 As ToolStripSeparator
+    Friend WithEvents 休日の一括設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 休日の背景色の設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents フォルダを開くToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents マイドキュメントの工程さんフォルダを開くToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents バックアップフォルダを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ライセンスキーを保存したフォルダを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents エラーログToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 休日設定の保存フォルダを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程線の外部ファイル保存フォルダを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator55 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 標準保存先のフォルダを開くToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ボタンロックToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ズーム90 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ズーム110 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 列の削除みたいな動作ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 選択日数分の工程前倒しToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 印刷しないToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM印刷する As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSM印刷しない As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 初起動日を昨日にするToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 読取専用ラベル As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents 今日で切れましたの日にするToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 四角形ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 影付き枠ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMS表示順序 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem57 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem58 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem59 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem60 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 表示順序ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents たて線太線ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 強調たて線の編集ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 強調たて線の編集ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSたてマイル As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator56 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator57 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 印刷禁止も印刷するToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator58 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 行のコピーToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行の切り取りToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator59 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents エラーファイルの修復ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator60 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents エラーファイルの修復ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton3 As ToolStripButton
+    Friend WithEvents ToolStripSeparator61 As ToolStripSeparator
+    Friend WithEvents オリジナル画像を登録ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CMS罫線 As ContextMenuStrip
+End Class

@@ -1,0 +1,55 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ボタン日期間 As ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+    Friend WithEvents BTN備考開閉 As CheckBox
+    Friend WithEvents ToolStripDropDownButton1 As ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents ズームボタン As ToolStripSplitButton
+    Friend WithEvents ズーム150 As ToolStripMenuItem
+    Friend WithEvents ズーム125 As ToolStripMenuItem
+    Friend WithEvents ズーム100 As ToolStripMenuItem
+    Friend WithEvents ズーム80 As ToolStripMenuItem
+    Friend WithEvents ズーム65 As ToolStripMenuItem
+    Friend WithEvents ズーム50 As ToolStripMenuItem
+    Friend WithEvents ズーム35 As ToolStripMenuItem
+    Friend WithEvents CMSセル左下右下 As ContextMenuStrip
+    Friend WithEvents CMS左右_コピー As ToolStripMenuItem
+    Friend WithEvents CMS左右_貼付 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator35 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator27 As ToolStripSeparator
+    Friend WithEvents CMS左右_左右設定 As ToolStripMenuItem
+    Friend WithEvents BtnモードE点線 As ToolStripButton
+    Friend WithEvents 色線文字の設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 工程線の線種設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 線の印刷太さ設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 工程表用紙の罫線設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 文字の基本設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ハッチの規定値を設定するToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents 作図設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents CMS布袋 As ContextMenuStrip
+    Friend WithEvents コピーToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 削除ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents CMSセル中下 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem10 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As ToolStripMenuItem
+    Friend WithEvents CMSセル中上 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem22 As ToolStripMenuItem
+    Friend WithEvents CMSセル行 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem15 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As ToolStripSeparator
+    Friend WithEvents CMSセル列 As ContextMenuStrip
+    Friend WithEvents ToolStripSeparator23 As ToolStripSeparator
+    Friend WithEvents 行を選択ToolStripMenuItem As ToolStripMenuItem
+End Class

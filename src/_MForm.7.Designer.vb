@@ -1,0 +1,50 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents クリアDeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 連続文字入力ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 印刷範囲期間ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents カレンダーの休日設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行の属性変更ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行を削除オブジェクト削除ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 印刷範囲の設定ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem31 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMS図形挿入 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 直線ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 長方形ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 円ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents テキストボックスToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 吹き出しボックスToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents びっくりToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ブロック矢印ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 矢印ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ブロック矢印Ｕ字ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BtnモードFバー As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CMS斜め As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 傾斜幅の設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMSバーチャート選択 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ブロックToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 角矢ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 半面取半面取ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 面取面取ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CMS塗潰 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem38 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem39 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem40 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents タイトルパネル外 As Panel
+    Friend WithEvents タイトルTS As ToolStrip
+    Friend WithEvents タイトルパネル中 As Panel
+End Class

@@ -1,0 +1,56 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents P1 As Panel
+    Friend WithEvents p1下 As タイトルラベルクラス
+    Friend WithEvents p1上 As タイトルラベルクラス
+    Friend WithEvents P2 As Panel
+    Friend WithEvents p2下 As タイトルラベルクラス
+    Friend WithEvents p2上 As タイトルラベルクラス
+    Friend WithEvents P3 As Panel
+    Friend WithEvents p3下 As タイトルラベルクラス
+    Friend WithEvents p3上 As タイトルラベルクラス
+    Friend WithEvents P4 As Panel
+    Friend WithEvents p4下 As タイトルラベルクラス
+    Friend WithEvents p4上 As タイトルラベルクラス
+    Friend WithEvents P5 As Panel
+    Friend WithEvents p5下 As タイトルラベルクラス
+    Friend WithEvents p5上 As タイトルラベルクラス
+    Friend WithEvents P6 As Panel
+    Friend WithEvents p6下 As タイトルラベルクラス
+    Friend WithEvents p6上 As タイトルラベルクラス
+    Friend WithEvents BTNタイトル開閉 As CheckBox
+    Friend WithEvents TSタイトルドロップ As ToolStripDropDownButton
+    Friend WithEvents ToolStripSeparator41 As ToolStripSeparator
+    Friend WithEvents ボタン高さ As ToolStripButton
+    Friend WithEvents ボタン列増 As ToolStripButton
+    Friend WithEvents ボタン列減 As ToolStripButton
+    Friend WithEvents ToolStripSeparator42 As ToolStripSeparator
+    Friend WithEvents ToolStripButton11 As ToolStripButton
+    Friend WithEvents 色と線と文字の設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 曜日背景色ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As ToolStripMenuItem
+    Friend WithEvents ToolStripButton13 As ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As ToolStripMenuItem
+    Friend WithEvents ユーザー登録ボタン As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem36 As ToolStripMenuItem
+    Friend WithEvents 新しい工程表を作成するToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TSB保存 As ToolStripSplitButton
+    Friend WithEvents 上書保存ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents 名前をつけて保存ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator45 As ToolStripSeparator
+    Friend WithEvents 終了ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator47 As ToolStripSeparator
+    Friend WithEvents 設定初期化ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 実装中ToolStripMenuItem2 As ToolStripMenuItem
+    Friend WithEvents B自動保存10 As ToolStripMenuItem
+    Friend WithEvents B自動保存30 As ToolStripMenuItem
+    Friend WithEvents ToolStripButton9 As ToolStripSplitButton
+    Friend WithEvents 開くToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As ToolStripSeparator
+    Friend WithEvents ボタン開く5履歴 As ToolStripMenuItem
+    Friend WithEvents ボタン半日 As ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents 休日にするToolStripMenuItem As ToolStripMenuItem
+End Class

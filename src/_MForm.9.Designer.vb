@@ -1,0 +1,53 @@
+Partial Class _MForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 休日をやめるToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 作業のある休日にするToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents 休日設定ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem25 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem37 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem42 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem16 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem46 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem47 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem48 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As ToolStripSeparator
+    Friend WithEvents 列の幅ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem33 As ToolStripMenuItem
+    Friend WithEvents ToolStripButton21 As ToolStripButton
+    Friend WithEvents ToolStripButton7 As ToolStripTextBox
+    Friend WithEvents 行の高さToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents 列の幅ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents CMS行属性 As ContextMenuStrip
+    Friend WithEvents 行属性a通常行 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As ToolStripSeparator
+    Friend WithEvents 行属性Jたて文字行 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator48 As ToolStripSeparator
+    Friend WithEvents 行属性R数値行ボタン As ToolStripMenuItem
+    Friend WithEvents カレンダー行ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 行属性B暦年 As ToolStripMenuItem
+    Friend WithEvents 行属性C暦月 As ToolStripMenuItem
+    Friend WithEvents 行属性D暦日 As ToolStripMenuItem
+    Friend WithEvents 行属性E曜日 As ToolStripMenuItem
+    Friend WithEvents 行属性F述べ日数 As ToolStripMenuItem
+    Friend WithEvents 行属性G実働日数 As ToolStripMenuItem
+    Friend WithEvents 行属性P文字リストボタン As ToolStripMenuItem
+    Friend WithEvents 起動状態ラベル As ToolStripStatusLabel
+    Friend WithEvents ToolStripButton2 As ToolStripDropDownButton
+    Friend WithEvents 図ボ15背景色 As ToolStripMenuItem
+    Friend WithEvents 図ボ14線色 As ToolStripMenuItem
+    Friend WithEvents 図ボ11工程線 As ToolStripMenuItem
+    Friend WithEvents 図ボ13枠線 As ToolStripMenuItem
+    Friend WithEvents 図ボ12バー As ToolStripMenuItem
+    Friend WithEvents ツールバー右 As ToolStrip
+    Friend WithEvents 字ボ1フォント名 As ToolStripButton
+    Friend WithEvents 字ボ2サイズ As ToolStripButton
+    Friend WithEvents 字ボ3色 As ToolStripButton
+    Friend WithEvents 字ボ4配置 As ToolStripButton
+End Class
