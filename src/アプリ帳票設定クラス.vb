@@ -1,0 +1,3 @@
+<Serializable>
+Public Class アプリ帳票設定クラス
+End Class

@@ -1,0 +1,2 @@
+Public Module 共有メモリ
+End Module

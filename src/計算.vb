@@ -1,0 +1,2 @@
+Public Module 計算
+End Module

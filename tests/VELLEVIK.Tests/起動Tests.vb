@@ -1,0 +1,2 @@
+Public Class 起動Tests
+End Class
