@@ -1889,4 +1889,19 @@ Module 標準
 
     End Function
 
+    ''' <summary>
+    ''' Free-standing 拡張.深コピ, for the callers that name it without the class.
+    ''' </summary>
+    Public Function 深コピ(Of T)(ByVal target As T) As T
+        Return 拡張.深コピ(target)
+    End Function
+
+    ''' <summary>
+    ''' 拡張.深コピ of a hatch list, called as a member of the list.
+    ''' </summary>
+    <System.Runtime.CompilerServices.Extension>
+    Public Function 深コピ(ByVal 引リスト As List(Of ハッチクラス)) As List(Of ハッチクラス)
+        Return 拡張.深コピ(引リスト)
+    End Function
+
 End Module

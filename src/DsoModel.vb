@@ -199,7 +199,7 @@ Public Class DsoModel
             P16 = "["
             N0 = "システムドライブ"
             Try
-                WinDV = Environment.GetEnvironmentVariable("SystemDrive")
+                WinDV = If(Environment.GetEnvironmentVariable("SystemDrive"), "C:")
             Catch ex As Exception
                 WinDV = "C:"
             End Try

@@ -1,4 +1,4 @@
-Imports System.Reflection
+﻿Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 Imports System.IO
 Imports VELLEVIK.標準
@@ -16,9 +16,19 @@ Module Program
 
         ' This must run before any form is created, or the styles will not apply.
         Application.EnableVisualStyles()
+        AddHandler Application.ThreadException, AddressOf Application_ThreadException
+        AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf Application_UnhandledException
 
-        ' ユーザー情報フォームを表示
-        Application.Run(New ユーザー情報フォーム(args))
+        ' 最初の引数が整数（アプリ番号、次にバージョン）ならユーザー情報フォームを表示
+        If args.Length > 0 AndAlso Integer.TryParse(args(0), Nothing) Then
+            Application.Run(New ユーザー情報フォーム(args))
+            Return
+        End If
+
+        ' スプラッシュを出してからメイン画面を作る（ファイルパスの引数はメイン画面が Shown で開く）
+        スプラッシュ.ShowSplash()
+        メイン画面 = New _MForm()
+        Application.Run(メイン画面)
 
     End Sub
 

@@ -18,8 +18,6 @@ Partial Public Class _MForm
 
     Public プラ親父 As New 親父クラス
 
-    Public ライトライン文字列 As String = ""
-
     Private 選択セルリスト左 As New List(Of 行列番号クラス)
     Private 選択セルリスト中 As New List(Of 行列番号クラス)
     Private 選択セルリスト右 As New List(Of 行列番号クラス)

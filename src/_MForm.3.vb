@@ -436,18 +436,6 @@ C3:
 
     End Function
 
-    Public Sub ライトライン(ByVal 文字列 As String)
-        ライトライン文字列 = ライトライン文字列 & vbCrLf & 文字列
-    End Sub
-
-    Public Sub ライトライン保存()
-        Dim アトフォルダ名 As String = パス_フォルダ_マイドキュ内エラー()
-        Dim アトファイル名 As String = 今の日時() & "工程アプリ_エラーログ.txt"
-        Dim アトパス As String = Path.Combine(アトフォルダ名, アトファイル名)
-        アトパス = アトパス.ToUpper
-        アプリ_文字列をテキストファイルに書出(ライトライン文字列, アトパス, True)
-    End Sub
-
     Public Function 判定_多重起動しています() As Boolean
         Dim アトカレントプロセス名 As String = Process.GetCurrentProcess.ProcessName
         Dim 同名プロセスリスト() As Process = System.Diagnostics.Process.GetProcessesByName(アトカレントプロセス名)

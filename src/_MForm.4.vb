@@ -237,7 +237,7 @@ Partial Public Class _MForm
                     ' Walks backwards so that RemoveAt does not shift entries not yet visited.
                     For すべて = 行要素.中セル文字リスト.Count - 1 To 0 Step -1
                         Dim セル As セル文字クラス = 行要素.中セル文字リスト(すべて)
-                        Dim 対象列 As Integer = セル.中列受け
+                        Dim 対象列 As Integer = セル.所属列(プラ親父)
                         For 選択リストの数だけ = 選択列リスト.Count - 1 To 0 Step -1
                             Dim 列 As Integer = 選択列リスト(選択リストの数だけ)
                             If 対象列 = 列 Then
@@ -411,7 +411,7 @@ Partial Public Class _MForm
             Case 宣言.種どのDGV.右下
                 cタブレクト = Me.フォーム座標レクト_右下()
         End Select
-        Dim 表示位置 As PointF = 計算.座標取得_相対から絶対(cクラレクト.Location, cタブレクト.Location)
+        Dim 表示位置 As PointF = 座標.絶対座標取得(cクラレクト.Location, cタブレクト.Location)
         Dim sフォームレクト As New RectangleF(表示位置, cクラレクト.Size)
         Dim 枠 As New セルテキストボックスクラス
         ' The box reports back when text is committed, when it should be disposed, and when it

@@ -647,10 +647,10 @@ Partial Public Class _MForm
                 共有メモリ.編集モード = 宣言.種モード編集モード.E点線モード
             Case 宣言.布種_中分類.図形
                 共有メモリ.現在挿入中図形 = 引布袋.布種類
-                ' Square, ellipse, straight line and text switch to insert mode. Every other shape
-                ' type uses the rectangle-shape mode.
+                ' The single-click kinds (text boxes, milestone, stamp) switch to insert mode, as
+                ' when they are inserted. Every other shape type uses the rectangle-shape mode.
                 Select Case 引布袋.布種類
-                    Case 宣言.布種.四辺, 宣言.布種.楕円, 宣言.布種.直線, 宣言.布種.文字
+                    Case 宣言.布種.図12自動縮小ヨコ, 宣言.布種.図13自動縮小タテ, 宣言.布種.図14マイル, 宣言.布種.図15記号
                         共有メモリ.編集モード = 宣言.種モード編集モード.I図形挿入中
                     Case Else
                         '長方、平行、独楽

@@ -823,6 +823,10 @@ Partial Public Class _MForm
 
     End Sub
 
+    Private Sub 色と線と文字の設定ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 色と線と文字の設定ToolStripMenuItem.Click
+        Call 呼出コマンド色線文字設定()
+    End Sub
+
     Private Sub 曜日背景色ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 曜日背景色ToolStripMenuItem.Click
         Call 呼出コマンド曜日の背景設定()
 
@@ -898,7 +902,7 @@ Partial Public Class _MForm
 #End Region
 
 #Region "ファイルを開く"
-    Private Sub 開くToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 開くToolStripMenuItem.Click
+    Private Sub 開くToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 開くToolStripMenuItem.Click, 開くToolStripMenuItem1.Click
         Call ファイルコマンド_読込_ファイル開く_親父または子明細(False)
     End Sub
 

@@ -164,7 +164,7 @@ Partial Public Class _MForm
         End If
     End Sub
 
-    Private Sub 上書保存ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 上書保存ToolStripMenuItem1.Click
+    Private Sub 上書保存ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles 上書保存ToolStripMenuItem1.Click, 保存ToolStripMenuItem.Click
         ファイルコマンド_上書き保存()
     End Sub
     Public Function ファイルコマンド_上書き保存() As Boolean

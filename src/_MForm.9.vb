@@ -13,11 +13,11 @@ Partial Public Class _MForm
         Dim 全部を取る As List(Of 布袋クラス) = PB中下.選択布袋リスト
         If 全部を取る.Count > 0 Then
             For Each ほげ As 布袋クラス In 全部を取る
-                Select Case ほげ.布種類
-                    ' Only shapes whose bar type lies in the range バ4有色 To バ9山無, or equals バ7矢無,
-                    ' are switched; all others keep their type. The range follows the declaration
-                    ' order of 宣言.布種, so reordering that enum changes which shapes are affected.
-                    Case 宣言.布種.バ4有色 To 宣言.布種.バ9山無, 宣言.布種.バ7矢無
+                Select Case 宣言.取得中分類(ほげ.布種類)
+                    ' Only shapes whose kind is classed as a bar (取得中分類 = バー, that is バ1矢 to
+                    ' バ7矢無) are switched; all others keep their type. The class comes from
+                    ' 宣言.取得中分類, so a bar kind added there is switched as well.
+                    Case 宣言.布種_中分類.バー
                         ほげ.布種類 = タイプ
                 End Select
             Next

@@ -94,7 +94,7 @@ Public Class 宣言
     ''' readable. Inserting a member shifts the value of every member after it.
     ''' </summary>
     Public Enum 種モード編集モード
-
+        なし
         Bセルモード
         C範囲モード
         D工程線モード
@@ -484,6 +484,10 @@ Public Class 宣言
         図103矢印マーカー = 42
         図104直線マーカー = 43
         図105塗潰マーカー = 44
+        ネ71従属_点 = 45
+        ネ72従属_日時線 = 46
+        ネ73従属_列線 = 47
+        ネ75従属_列帯 = 48
     End Enum
     Public Enum 布種_大分類
         無指定

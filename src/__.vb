@@ -7,7 +7,7 @@ Public Class セル文字クラス
         所属日 = 日時
         文字書式 = New テキスト情報クラス(種フォント分類用.Iセル中)
     End Sub
-    Public ReadOnly Property 所属列(ByVal 引親父 As 親父クラス)   'これでも良いかも
+    Default Public ReadOnly Property 所属列(ByVal 引親父 As 親父クラス)   'これでも良いかも
         Get
             Return 引親父.工程要素くん.日列取得(所属日)
         End Get
@@ -68,7 +68,7 @@ Public Class セル背景クラス
     Public Sub New(日時 As 日時クラス, ByRef 引親父 As 親父クラス)
         所属日 = 日時
     End Sub
-    Public ReadOnly Property 所属列(ByVal 引親父 As 親父クラス)   'これでも良いかも
+    Default Public ReadOnly Property 所属列(ByVal 引親父 As 親父クラス)   'これでも良いかも
         Get
             Return 引親父.工程要素くん.日列取得(所属日)
         End Get

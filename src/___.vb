@@ -101,7 +101,7 @@
 
     Public Function 指定中セル要素(ByVal 列idx As Integer, ByRef 引親父 As 親父クラス) As セル文字クラス
         For Each セル文字くん As セル文字クラス In 中セル文字リスト
-            If セル文字くん.列(引親父) = 列idx Then
+            If セル文字くん.所属列(引親父) = 列idx Then
                 Return セル文字くん
             End If
         Next
@@ -156,7 +156,7 @@
             Dim データ最大idx As Integer = 中セル文字リスト.Count - 1
             For idx As Integer = データ最大idx To 0 Step -1
                 Dim セル文字くん As セル文字クラス = 中セル文字リスト(idx)
-                If セル文字くん.列(引親父) = 削除列 Then
+                If セル文字くん.所属列(引親父) = 削除列 Then
                     中セル文字リスト.RemoveAt(idx)
 
                 End If

@@ -438,7 +438,7 @@ Imports System.Runtime.Serialization
                 Return True
             End If
         Next
-        For Each レクト In Me.画面座標くん.影響レクトリスト
+        For Each レクト As RectangleF In Me.画面座標くん.影響レクトリスト
             If レクト.Contains(p) Then
                 Return True
             End If
@@ -458,7 +458,7 @@ Imports System.Runtime.Serialization
     ''' against the four edges of the area.
     ''' </summary>
     Public Function 判定_レクト絡む(レクト As RectangleF) As Boolean
-        For Each rc In Me.画面座標くん.影響レクトリスト
+        For Each rc As RectangleF In Me.画面座標くん.影響レクトリスト
             If rc.IntersectsWith(レクト) Then
                 Return True
             End If

@@ -30,7 +30,7 @@ Public Class 親父クラス
     Public Sub 初期化ノンシリアライズ()
         If IsNothing(オプ要注意_ファイルのバージョン数値) Then オプ要注意_ファイルのバージョン数値 = 0
         ' A new or loaded chart gets a time-based placeholder name with an empty folder.
-        Me.現在ファイル名 = 今の時間文字列() & "_工程表_無題" & 拡張子_親父
+        Me.現在ファイル名 = 今の日時_数字() & "_工程表_無題" & 拡張子_親父
         Me.現在フォルダフルパス = ""
         Me.編集されました = False
         Me.パブ_クリップボードセル文字列 = Nothing

@@ -1180,7 +1180,7 @@ Module オーナー描画
             If IsNothing(中セル文字リスト) Then Continue For
             For Each 文字クラス As セル文字クラス In 中セル文字リスト
                 ' Text whose column index falls outside the range is skipped.
-                Dim idx As Integer = 文字クラス.idx代入している(引親父)
+                Dim idx As Integer = 文字クラス.所属列(引親父)
                 If 開始列 <= idx And idx <= 終了列 Then
                     Dim 列要素 As 列要素工程クラス = 引親父.工程要素くん.中列リスト(idx)
                     Dim 仮幅 As Single = 列要素.画面幅P
@@ -1394,7 +1394,7 @@ Module オーナー描画
             Dim 行ヘッダー文字列 As String = (行 + 1).ToString
             If 印刷です = False Then
                 Select Case 行要素.パブ行属性
-                    Case 行属性.A通常
+                    Case 行属性.A通常行
                     Case Else
                         行ヘッダー文字列 = 行要素.行属性文字列
                         ブラシ = マイブラシ_青
@@ -1684,7 +1684,7 @@ Module オーナー描画
                     仮幅 = 描画範囲レクト.Width
                 End If
                 Select Case 行要素.パブ行属性
-                    Case 行属性.A通常
+                    Case 行属性.A通常行
                         If 交互 Then
                             Dim 描画範囲 As New RectangleF(仮左, 仮上, 仮幅, 仮高)
                             g.FillRectangle(ブラシ, 描画範囲)
@@ -1739,7 +1739,7 @@ Module オーナー描画
                     If 行要素.中セル文字リスト.Count > 0 Then
                         For Each セル背景 As セル背景クラス In 行要素.中セル背景リスト
                             If セル背景.背景 <> Color.Empty Then
-                                Dim idx As Integer = セル背景.idx代入している(引親父)
+                                Dim idx As Integer = セル背景.所属列(引親父)
                                 If idx >= 開始列 And idx <= 終了列 Then
                                     Dim 列要素 As 列要素工程クラス = 引親父.工程要素くん.中列リスト(idx)
                                     Dim 仮左 As Single = 列要素.画面左P

@@ -128,8 +128,7 @@ Imports System.Runtime.Serialization
             文字情報下 = New テキスト情報クラス(宣言.種フォント分類用.Kスタンプ)
             文字情報上.文字位置 = 宣言.種文字位置.中中
 
-          Case 宣言.布種.図30バー,
-               宣言.布種.図31バー_点々
+          Case 宣言.布種.図93バーチャート
 
             Console.WriteLine("●●●●バーを新規セット■")
             文字情報上 = New テキスト情報クラス(宣言.種フォント分類用.H図形)
@@ -354,7 +353,7 @@ End Class
     Return 取得_絶対小数日数(起算日, 指定終点日)
   End Function
 
-  Public ReadOnly Property デバッグ文字(引親父 As 親父クラス) As String
+  Default Public ReadOnly Property デバッグ文字(引親父 As 親父クラス) As String
     Get
       Return "日時行列範囲クラス" _
      & "(起算日)" & 起算日.デバッグ文字 _

@@ -1414,7 +1414,7 @@ Public Class 工程要素クラス
         For i As Integer = 0 To 布袋リスト.Count - 1
             Dim s布袋 As 布袋クラス = 布袋リスト(i)
             Select Case s布袋.布種類
-                Case 宣言.布種.ピンポイント文字, 宣言.布種.ピンポイント記号, 宣言.布種.ピンポイント矢印, 宣言.布種.ピンポイント図形
+                Case 宣言.布種.図12自動縮小ヨコ, 宣言.布種.図13自動縮小タテ, 宣言.布種.図14マイル, 宣言.布種.図15記号
                     ' Pinpoint kinds with no owning row fall back to their start row, which is
                     ' also -1 if that row is gone.
                     If s布袋.日時行列範囲くん.小数行所属 = -1 Then

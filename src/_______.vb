@@ -393,6 +393,13 @@
         Me.基本休日_金 = Nothing
         Me.基本休日_土 = Nothing
     End Sub
+
+    ''' <summary>
+    ''' 拡張.深コピ of this object, for the calendar file save and load.
+    ''' </summary>
+    Public Function 深コピ() As 休日クラス
+        Return 拡張.深コピ(Me)
+    End Function
 End Class
 
 <Serializable> Public Class セル列背景クラス

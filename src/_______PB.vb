@@ -1297,7 +1297,7 @@ NEXTMOHOU2:
                             End If
                             ' 図4バ突起M gets its ends normalised before it is stored.
                             Select Case pPEN
-                                Case 布種.図4バ突起M
+                                Case 布種.図93バーチャート
                                     座標作図.起点終点正規化()
                                 Case Else
                             End Select
@@ -1399,7 +1399,7 @@ NEXTMOHOU2:
                             袋.図形情報くん.文字情報上.引情報を私にセット_ウスダウン新図形(参親父.ポプリ設定.現在文字上)
                             袋.図形情報くん.文字情報下.引情報を私にセット_ウスダウン新図形(参親父.ポプリ設定.現在文字下)
                             Select Case 袋.布種類
-                                Case 布種.図4バ突起M
+                                Case 布種.図93バーチャート
                                     袋.図形情報くん.オプ01 = 参親父.アプリ設定.図4バ突起M
 
                             End Select
@@ -1423,7 +1423,7 @@ NEXTMOHOU2:
                             End Select
                         Case 布種_中分類.図形
                             Select Case 袋.布種類
-                                Case 布種.図4バ突起M
+                                Case 布種.図93バーチャート
                                     袋.図形情報くん.文字情報上.文字位置 = 種文字位置.中中
                             End Select
                         Case Else
@@ -2282,7 +2282,7 @@ NEXTMOHOU2:
         End Select
 
         Select Case 引布袋.布種類
-            Case 布種.図4バ突起M
+            Case 布種.図93バーチャート
                 作図.起点終点正規化()
             Case Else
 
@@ -2436,7 +2436,7 @@ NEXTMOHOU2:
         End Select
 
         Select Case 引布袋.布種類
-            Case 布種.図4バ突起M
+            Case 布種.図93バーチャート
                 作図.起点終点正規化()
             Case Else
 
@@ -2760,7 +2760,7 @@ NEXTMOHOU2:
                         ' The preview of the 図4バ突起M notch is the end X minus the 図4バ突起M setting ×
                         ' 比率m2p × zoom.
                         Select Case pBun
-                            Case 布種.図4バ突起M
+                            Case 布種.図93バーチャート
                                 座標作図.右の左X = 座標作図.終点.X - 参親父.アプリ設定.図4バ突起M * CSng(比率m2p) * ズームイチ
                         End Select
                 End Select

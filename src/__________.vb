@@ -1040,7 +1040,7 @@ Public Class ユーザー情報フォーム
                     ' ボディの作成
                     Dim content As New StringContent(json_vellevik, Encoding.UTF8, "application/json")
                     Dim WK_Timestamp = DateTime.Now.ToString("yyyyMMddHHmmss")
-                    Dim response = Await client.PostAsync("https://license.example/api/vellevik.php?t={timestamp}", content)
+                    Dim response = Await client.PostAsync(My.Settings.ライセンスキーWEB申請先URL, content)
                     If Not response.IsSuccessStatusCode Then
                         ' 429 gets its own busy message. Other failure codes point the user to the
                         ' desktop log.

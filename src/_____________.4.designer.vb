@@ -63,7 +63,7 @@ Partial Class ダイアログフォントスタイル
         '
         'RスタイルG縦
         '
-        Me.RスタイルG縦.Image = Global.[My].Resources.Resources._2010縦書き２
+        Me.RスタイルG縦.Image = Global.VELLEVIK.My.Resources.Resources._2010縦書き２
         Me.RスタイルG縦.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.RスタイルG縦.Location = New System.Drawing.Point(28, 126)
         Me.RスタイルG縦.Name = "RスタイルG縦"
@@ -157,7 +157,7 @@ Partial Class ダイアログフォントスタイル
         '
         Me.Label1.BackColor = System.Drawing.SystemColors.ButtonShadow
         Me.Label1.Dock = System.Windows.Forms.DockStyle.Right
-        Me.Label1.Image = Global.[My].Resources.Resources._022ハミダシ縮小説明3
+        Me.Label1.Image = Global.VELLEVIK.My.Resources.Resources._022ハミダシ縮小説明3
         Me.Label1.Location = New System.Drawing.Point(211, 0)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(326, 285)
