@@ -411,7 +411,6 @@ Public Module 共通モジュール
             g.CopyFromScreen(範囲.Location, Point.Empty, 範囲.Size)
         End Using
         Clipboard.SetImage(画像)
-        MsgBox("画面をコピーしました" & vbCrLf & "クリップボードから取込んでください")
     End Sub
 
 End Module
