@@ -190,7 +190,7 @@ Partial Public Class _MForm
         呼び出しコマンド_ユーザー登録２()
     End Sub
     Sub 呼び出しコマンド_ユーザー登録()
-        ' 工程さん（アプリ番号４）と動いているバージョンを引数に、このアプリをユーザー情報フォームとして別に起動する
+        ' このアプリの番号（４）と動いているバージョンを引数に、このアプリをユーザー情報フォームとして別に起動する
         Dim myProcName As String = Reflection.Assembly.GetExecutingAssembly.Location
         Dim バージョン As String = Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
         System.Diagnostics.Process.Start(myProcName, "4 " & バージョン)

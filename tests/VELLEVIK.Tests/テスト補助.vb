@@ -6,6 +6,18 @@ Imports System.Reflection
 Public Module テスト補助
 
     ''' <summary>
+    ''' Program.Main と同じく、スプラッシュを出してからメイン画面を作る（その間のメッセージには答える）
+    ''' </summary>
+    Public Function メイン画面を作る() As _MForm
+        Dim 画面 As _MForm = Nothing
+        メッセージに答えて実行(Sub()
+                           スプラッシュ.ShowSplash()
+                           画面 = New _MForm()
+                       End Sub)
+        Return 画面
+    End Function
+
+    ''' <summary>
     ''' 動作を実行し、その間に開いたメッセージボックスへ答えて閉じる。表示された文を順に返す
     ''' </summary>
     Public Function メッセージに答えて実行(動作 As Action, Optional 答え As MsgBoxResult = MsgBoxResult.Ok) As List(Of String)
@@ -38,6 +50,28 @@ Public Module テスト補助
             タイマー.Dispose()
         End Try
         Return 文リスト
+    End Function
+
+    ''' <summary>
+    ''' 動作の間に開いたモーダルのフォーム（メッセージボックス以外、ColorDialog などの箱も含む）を一度ずつ 応答 に渡す。
+    ''' 応答 は欄を埋めて OK を押す。メッセージボックスには 答え で答え、その文を返す
+    ''' </summary>
+    Public Function ダイアログに答えて実行(動作 As Action, 応答 As Action(Of Form), Optional 答え As MsgBoxResult = MsgBoxResult.Ok) As List(Of String)
+        Dim 済み As New HashSet(Of Form)
+        Dim タイマー As New Timer With {.Interval = 100}
+        AddHandler タイマー.Tick,
+            Sub()
+                For Each フォーム As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If フォーム.Modal AndAlso Not フォーム.GetType().Name.Contains("MessageBoxForm") AndAlso 済み.Add(フォーム) Then 応答(フォーム)
+                Next
+            End Sub
+        タイマー.Start()
+        Try
+            Return メッセージに答えて実行(動作, 答え)
+        Finally
+            タイマー.Stop()
+            タイマー.Dispose()
+        End Try
     End Function
 
 End Module

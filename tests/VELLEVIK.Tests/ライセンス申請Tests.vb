@@ -12,7 +12,7 @@ Public Class ライセンス申請Tests
     Private Const チェック前の文 As String = "入力内容をチェックする"
 
     ''' <summary>
-    ''' 工程さん（アプリ番号４）で、チェックを全部通る入力をしたフォーム。支払日は10日前
+    ''' このアプリ（アプリ番号４）で、チェックを全部通る入力をしたフォーム。支払日は10日前
     ''' </summary>
     Private Shared Function 入力済みフォーム(決済番号 As Integer, 決済ID As String) As ユーザー情報フォーム
         Dim F As New ユーザー情報フォーム({"4", "1.2.3.4"})
@@ -88,7 +88,7 @@ Public Class ライセンス申請Tests
         ' デスクトップは Windows では常にある
         Dim デスクトップ As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
         Directory.CreateDirectory(デスクトップ)
-        Dim 前からのログ = Directory.GetFiles(デスクトップ, "【削除OK】工程さん_WEB申請ログ_*.txt")
+        Dim 前からのログ = Directory.GetFiles(デスクトップ, "【削除OK】*_WEB申請ログ_*.txt")
         Dim 元の文脈 = Threading.SynchronizationContext.Current
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim 履歴ファイル As String = ""
@@ -110,7 +110,7 @@ Public Class ライセンス申請Tests
                         Loop
                     End Sub)
 
-                新しいログ = Directory.GetFiles(デスクトップ, "【削除OK】工程さん_WEB申請ログ_*.txt").Except(前からのログ).ToArray()
+                新しいログ = Directory.GetFiles(デスクトップ, "【削除OK】*_WEB申請ログ_*.txt").Except(前からのログ).ToArray()
                 Assert.True(受信.IsCompleted, "代役サーバーに申請が届かない")
                 Dim 受けた = JObject.Parse(受信.Result)
                 履歴ファイル = Path.Combine(宣言.パス_フォルダ_申請ログ保存先(), CStr(受けた("php_webid")) & ".txt")

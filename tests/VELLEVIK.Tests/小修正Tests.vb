@@ -4,14 +4,6 @@
 Public Class 小修正Tests
 
     ''' <summary>
-    ''' プログラムと同じく、スプラッシュを出してから主画面を作る
-    ''' </summary>
-    Private Shared Function 主画面() As _MForm
-        スプラッシュ.ShowSplash()
-        Return New _MForm()
-    End Function
-
-    ''' <summary>
     ''' 休日にかかる工程線は、実線の細線〜極太なら休日の上に白抜きの点を打ち、極細と点線には打たない
     ''' </summary>
     <Theory>
@@ -20,7 +12,7 @@ Public Class 小修正Tests
     <InlineData(種線アプリ選択.B極細, False)>
     <InlineData(種線アプリ選択.I太い点線, False)>
     Public Sub 工程線の休日点は実線の細線から極太だけ(線種 As 種線アプリ選択, 点を打つ As Boolean)
-        Using 画面 As _MForm = 主画面()
+        Using 画面 As _MForm = メイン画面を作る()
             Dim 親父 As 親父クラス = 画面.プラ親父
             Dim 休日 As PointF = 親父.休日X範囲リスト(0)
             Dim 日幅 As Single = 休日.Y - 休日.X
@@ -51,7 +43,7 @@ Public Class 小修正Tests
     ''' </summary>
     <Fact>
     Public Sub 拡大は大きい用紙だけ確認し_いいえなら倍率そのまま()
-        Using 画面 As _MForm = 主画面()
+        Using 画面 As _MForm = メイン画面を作る()
             Dim 元 As Single = 共有メモリ.ズームイチ
 
             画面.プラ親父.アプリ設定.帳票設定_用紙サイズ = 種用紙サイズ.A1ヨコ
@@ -72,7 +64,7 @@ Public Class 小修正Tests
     ''' </summary>
     <Fact>
     Public Sub バー種の変更は選んだバーだけを変える()
-        Using 画面 As _MForm = 主画面()
+        Using 画面 As _MForm = メイン画面を作る()
             Dim 親父 As 親父クラス = 画面.プラ親父
             Dim y As Single = 親父.工程要素くん.下行リスト(2).画面上P + 親父.工程要素くん.下行リスト(2).画面高P / 2
             Dim 線 = 親父.工程要素くん.新布袋ID付与済(New 座標作図クラス(布種.ネ5水水, New PointF(50, y), New PointF(200, y), y, 親父, True, 共有メモリ.ズームイチ, False), 親父)
