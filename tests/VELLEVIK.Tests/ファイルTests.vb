@@ -25,27 +25,6 @@ Public Class ファイルTests
     End Sub
 
     ''' <summary>
-    ''' 動作の間に開くモーダル画面（メッセージボックス以外）へ 答え方 で答える。メッセージには 箱の答え（既定 いいえ）で答え、その文を返す
-    ''' </summary>
-    Private Shared Function 画面に答えて実行(動作 As Action, 答え方 As Action(Of Form), Optional 箱の答え As MsgBoxResult = MsgBoxResult.No) As List(Of String)
-        Dim 答えた As New HashSet(Of Form)
-        Dim タイマー As New Timer With {.Interval = 100}
-        AddHandler タイマー.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If Not f.Modal OrElse f.GetType().Name.Contains("MessageBoxForm") OrElse Not 答えた.Add(f) Then Continue For
-                    答え方(f)
-                Next
-            End Sub
-        タイマー.Start()
-        Try
-            Return メッセージに答えて実行(動作, 箱の答え)
-        Finally
-            タイマー.Dispose()
-        End Try
-    End Function
-
-    ''' <summary>
     ''' ファイルダイアログ（Mono の DialogForm）のファイル名欄へパスを入れて Save／Open を押す
     ''' </summary>
     Private Shared Function ファイル名で答える(パス As String) As Action(Of Form)
@@ -83,7 +62,7 @@ Public Class ファイルTests
                                          End Sub).Count)
             画面.プラ今回上書バックアップする = True
             画面.プラ親父.現在画像ID = 4321
-            画面に答えて実行(Sub() 画面.名前をつけて保存ToolStripMenuItem1.PerformClick(), ファイル名で答える(パス))
+            ダイアログに答えて実行(Sub() 画面.名前をつけて保存ToolStripMenuItem1.PerformClick(), ファイル名で答える(パス), MsgBoxResult.No)
             Assert.True(File.Exists(パス))
             Assert.Equal(パス, 共有メモリ.最近使ったファイルリスト(0))
             Assert.Equal(パス, 画面.ボタン開く5履歴.DropDownItems(0).Tag)
@@ -117,13 +96,13 @@ Public Class ファイルTests
     Public Sub 開く_ダイアログで選んだ工程表_修復は編集中なら断る()
         Dim パス As String = 工程表を置く("開くテスト.HTE", 555)
         Using 画面 = メイン画面を作る()
-            画面に答えて実行(Sub() 画面.ToolStripButton9.PerformButtonClick(), ファイル名で答える(パス))
+            ダイアログに答えて実行(Sub() 画面.ToolStripButton9.PerformButtonClick(), ファイル名で答える(パス), MsgBoxResult.No)
             Assert.Equal(555, 画面.プラ親父.現在画像ID)
             Assert.Equal(パス, 画面.ボタン開く5履歴.DropDownItems(0).Tag)
             Assert.False(画面.プラ親父.編集されました)
 
             画面.プラ親父.編集されました = True
-            Dim 文 = 画面に答えて実行(Sub() Assert.False(画面.ファイルコマンド_読込_ファイル開く_親父修復して閉じる()),
+            Dim 文 = ダイアログに答えて実行(Sub() Assert.False(画面.ファイルコマンド_読込_ファイル開く_親父修復して閉じる()),
                                Sub(f) f.DialogResult = DialogResult.Cancel, MsgBoxResult.Yes)
             Assert.StartsWith("一旦、現在編集中のファイルを閉じて", 文.Last())
         End Using
@@ -139,7 +118,7 @@ Public Class ファイルTests
         共有メモリ.最近使ったファイルパス追加(パス)
         Using 画面 = メイン画面を作る()
             Dim 開いた As New List(Of String)
-            画面に答えて実行(
+            ダイアログに答えて実行(
                 Sub()
                     画面.Show()
                     Dim 待ち = Now.AddSeconds(10)
@@ -154,7 +133,7 @@ Public Class ファイルTests
                     一覧.Items(0).Selected = True
                     GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                         Invoke(一覧, {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
-                End Sub)
+                End Sub, MsgBoxResult.No)
             Assert.Contains("なにするダイアログ", 開いた)
             Assert.Equal(777, 画面.プラ親父.現在画像ID)
             Assert.Equal("スタート.HTE", 画面.Text)
@@ -229,7 +208,7 @@ Public Class ファイルTests
     Public Sub 新しい工程表ウィザード_帳票選択から最後まで()
         Using 画面 = メイン画面を作る()
             Dim 開いた As New List(Of String)
-            Dim 文 = 画面に答えて実行(
+            Dim 文 = ダイアログに答えて実行(
                 Sub() 画面.コマンド初期設定ウィザード(),
                 Sub(f)
                     開いた.Add(f.GetType().Name)

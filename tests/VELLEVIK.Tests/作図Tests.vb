@@ -13,25 +13,6 @@ Public Class 作図Tests
         型.GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(画面.PB中下, {引数})
     End Sub
 
-    ''' <summary>動作の間に開いたモーダルのフォーム（メッセージボックス以外）を 応答 に渡す</summary>
-    Private Shared Function ダイアログに答えて(動作 As Action, 応答 As Action(Of Form), Optional 答え As MsgBoxResult = MsgBoxResult.Ok) As List(Of String)
-        Dim 済み As New HashSet(Of Form)
-        Dim タイマー As New Timer With {.Interval = 100}
-        AddHandler タイマー.Tick,
-            Sub()
-                For Each フォーム In Application.OpenForms.Cast(Of Form).ToList()
-                    If フォーム.Modal AndAlso Not フォーム.GetType().Name.Contains("MessageBoxForm") AndAlso 済み.Add(フォーム) Then 応答(フォーム)
-                Next
-            End Sub
-        タイマー.Start()
-        Try
-            Return メッセージに答えて実行(動作, 答え)
-        Finally
-            タイマー.Stop()
-            タイマー.Dispose()
-        End Try
-    End Function
-
     ''' <summary>文字ダイアログには 文字 を入れて決定、ほかのダイアログは閉じる</summary>
     Private Shared Function 文字で答える(文字 As String) As Action(Of Form)
         Return Sub(f)
@@ -73,7 +54,7 @@ Public Class 作図Tests
             Dim 親父 = 画面.プラ親父
             Dim 描く = Function(ボタン As ToolStripItem, y As Integer) As 布袋クラス
                          Dim 前 = 布袋達(画面).Count
-                         ダイアログに答えて(Sub()
+                         ダイアログに答えて実行(Sub()
                                        ボタン.PerformClick()
                                        押す(画面, New Point(100, y))
                                        押す(画面, New Point(300, y))
@@ -94,7 +75,7 @@ Public Class 作図Tests
 
             Dim 行 = 親父.工程要素くん.下行リスト(3)
             Dim 前日 = 行.進捗日
-            ダイアログに答えて(Sub() 画面.ToolStripMenuItem28.PerformClick(), Sub(f) CType(f, ダイアログ_進捗).ボタンOK.PerformClick())
+            ダイアログに答えて実行(Sub() 画面.ToolStripMenuItem28.PerformClick(), Sub(f) CType(f, ダイアログ_進捗).ボタンOK.PerformClick())
             Assert.Equal(種モード編集モード.M進捗線, 共有メモリ.編集モード)
             押す(画面, New Point(200, 107))
             Assert.NotEqual(前日, 行.進捗日)
@@ -112,7 +93,7 @@ Public Class 作図Tests
     Public Sub 図形_ラベル_折れ線_マイル_マーカー_スタンプを挿入する()
         Using 画面 = メイン画面を作る()
             Dim 前 = 布袋達(画面).Count
-            ダイアログに答えて(Sub()
+            ダイアログに答えて実行(Sub()
                           画面.コマンド図形挿入モード開始(布種.図2円)
                           押す(画面, New Point(400, 100))
                           押す(画面, New Point(500, 200))
@@ -144,7 +125,7 @@ Public Class 作図Tests
             Assert.Equal(種モード編集モード.C範囲モード, 共有メモリ.編集モード)
 
             Dim 記号 As String = Nothing
-            ダイアログに答えて(Sub() 画面.ToolStripDropDownButton2.PerformClick(),
+            ダイアログに答えて実行(Sub() 画面.ToolStripDropDownButton2.PerformClick(),
                       Sub(f)
                           Dim 星 = CType(f, ダイアログ_スタンプ).Ch黒星
                           記号 = 星.Text
@@ -169,7 +150,7 @@ Public Class 作図Tests
     Public Sub 写真を挿入し_写真ダイアログで削除する()
         Using 画面 = メイン画面を作る()
             Dim 画像 As New Bitmap(30, 20)
-            ダイアログに答えて(Sub()
+            ダイアログに答えて実行(Sub()
                           画面.To写真27.PerformClick()
                           押す(画面, New Point(400, 100))
                           押す(画面, New Point(500, 200))
@@ -182,7 +163,7 @@ Public Class 作図Tests
             Assert.Equal(布種.図8画像, 袋.布種類)
             Assert.Same(画像, 画面.プラ親父.指定フル画像(袋.画像ID))
 
-            ダイアログに答えて(Sub() GetType(_MForm).GetMethod("呼出コマンド写真ダイアログ", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(画面, {袋.布袋ID}),
+            ダイアログに答えて実行(Sub() GetType(_MForm).GetMethod("呼出コマンド写真ダイアログ", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(画面, {袋.布袋ID}),
                       Sub(f) CType(f, ダイアログ写真).B削除.PerformClick())
             Assert.DoesNotContain(袋, 布袋達(画面))
         End Using
@@ -194,7 +175,7 @@ Public Class 作図Tests
     <Fact>
     Public Sub 選んでコピー貼付_共有メモリ貼付_削除する()
         Using 画面 = メイン画面を作る()
-            ダイアログに答えて(Sub()
+            ダイアログに答えて実行(Sub()
                           画面.BtnモードD工程線.PerformClick()
                           押す(画面, New Point(100, 100))
                           押す(画面, New Point(300, 100))
@@ -242,7 +223,7 @@ Public Class 作図Tests
     Public Sub 選んだ図形の書式を変え_ハンドルで動かす()
         Using 画面 = メイン画面を作る()
             Dim 親父 = 画面.プラ親父
-            ダイアログに答えて(Sub()
+            ダイアログに答えて実行(Sub()
                           画面.BtnモードFバー.PerformClick()
                           押す(画面, New Point(100, 100))
                           押す(画面, New Point(300, 100))
@@ -253,10 +234,10 @@ Public Class 作図Tests
             Assert.Equal(布種.バ4片面, 袋.布種類)
             画面.T起点円.PerformClick()
             Assert.Equal(種作図円形.円, 袋.図形情報くん.左円形)
-            ダイアログに答えて(Sub() 画面.図ボ3ネット線種.PerformClick(), Sub(f) CType(f, ダイアログ選択_既定線).線J破線.PerformClick())
+            ダイアログに答えて実行(Sub() 画面.図ボ3ネット線種.PerformClick(), Sub(f) CType(f, ダイアログ選択_既定線).線J破線.PerformClick())
             Assert.Equal(種線アプリ選択.J破線, 袋.図形情報くん.ネット線種)
             Assert.Equal(種線アプリ選択.J破線, 親父.ポプリ設定.現在図形ネット線種)
-            ダイアログに答えて(Sub() 画面.図ボ6枠線種.PerformClick(), Sub(f) CType(f, ダイアログ選択_既定線).線D中線.PerformClick())
+            ダイアログに答えて実行(Sub() 画面.図ボ6枠線種.PerformClick(), Sub(f) CType(f, ダイアログ選択_既定線).線D中線.PerformClick())
             Assert.Equal(種線アプリ選択.D中線, 袋.図形情報くん.枠線種)
 
             Dim 行 = 袋.日時行列範囲くん.整数起点行
@@ -269,7 +250,7 @@ Public Class 作図Tests
             Assert.Equal("鉄筋", 布袋達(画面).Last().文字列上プロパ)
             Assert.DoesNotContain(移, 布袋達(画面))
 
-            ダイアログに答えて(Sub() 画面.ToolStripButton1.PerformClick(),
+            ダイアログに答えて実行(Sub() 画面.ToolStripButton1.PerformClick(),
                       Sub(f)
                           If TypeOf f Is ダイアログ選択_既定線 Then
                               CType(f, ダイアログ選択_既定線).線J破線.PerformClick()
