@@ -540,6 +540,13 @@ a1:
         T起点半円.Checked = False
         T終点円.Checked = False
         T終点半円.Checked = False
+        T端部白.Enabled = True
+        T端部黒.Enabled = True
+        T端部透明.Enabled = True
+        T起点円.Enabled = True
+        T起点半円.Enabled = True
+        T終点円.Enabled = True
+        T終点半円.Enabled = True
 
         Dim 選択布袋リスト As List(Of 布袋クラス) = PB中下.選択布袋リスト
         ' The checks reflect the shape only when exactly one is selected. A value not listed in a

@@ -253,9 +253,9 @@ Partial Public Class _MForm
             '背景色変更
             For 行index As Integer = 始端行index To 終端行index
                 Dim 行要素 As 行要素クラス = プラ親父.工程要素くん.下行リスト(行index)
-                行要素.中セル背景リスト = New List(Of セル背景クラス)
                 For 列index As Integer = 始端列index To 終端列index
                     Dim デート時 As 日時クラス = プラ親父.工程要素くん.中列リスト(列index).起算日
+                    行要素.中セル背景リスト.RemoveAll(Function(背景) 背景.所属日.判定同一日(デート時.デートタイム))
                     Dim 新背景 As セル背景クラス = New セル背景クラス(デート時, プラ親父)
                     新背景.背景 = 公開色
                     行要素.中セル背景リスト.Add(新背景)

@@ -771,16 +771,9 @@ Partial Public Class _MForm
 
     Public Sub コマンド選択列を平日にする()
 
-        ' The three passes run in this order over the whole selection: mark as workday, clear
-        ' designated holiday, clear designated workday.
+        ' The three passes run in this order over the whole selection: clear designated holiday,
+        ' clear designated workday, mark as workday.
         If 選択列リスト.Count < 1 Then MsgBox("セルが選択されていません")
-        For Each idx In 選択列リスト
-            Dim 列 As 列要素工程クラス = プラ親父.工程要素くん.中列リスト(idx)
-            Dim 起算日 As Date = 列.起算日.デートタイム
-            プラ親父.アプリ設定.休日くん.指定日を作業日にする(起算日, プラ親父)
-        Next
-
-
         For Each idx In 選択列リスト
             Dim 列 As 列要素工程クラス = プラ親父.工程要素くん.中列リスト(idx)
             Dim 起算日 As Date = 列.起算日.デートタイム
@@ -792,6 +785,13 @@ Partial Public Class _MForm
             Dim 列 As 列要素工程クラス = プラ親父.工程要素くん.中列リスト(idx)
             Dim 起算日 As Date = 列.起算日.デートタイム
             プラ親父.アプリ設定.休日くん.指定作業日やめる(起算日, プラ親父)
+        Next
+
+
+        For Each idx In 選択列リスト
+            Dim 列 As 列要素工程クラス = プラ親父.工程要素くん.中列リスト(idx)
+            Dim 起算日 As Date = 列.起算日.デートタイム
+            プラ親父.アプリ設定.休日くん.指定日を作業日にする(起算日, プラ親父)
         Next
 
 

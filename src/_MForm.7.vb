@@ -25,7 +25,8 @@ Partial Public Class _MForm
         Return False
     End Function
     ''' <summary>
-    ''' Always ends the application with End, whatever the user answers and even if the save fails.
+    ''' A file that could not be read stops here after the open's own message. Otherwise this always
+    ''' ends the application with End, whatever the user answers and even if the save fails.
     ''' End terminates at once without raising FormClosing, so neither the unsaved-changes prompt
     ''' nor the auto-save of settings runs.
     ''' </summary>
@@ -34,6 +35,7 @@ Partial Public Class _MForm
         Dim ファイルクラス As New FSOクラス
         Dim f As Boolean
         f = ファイルクラス.既存ファイル開く_親父ファイル(ファイルパス, プラ親父)
+        If f = False Then Exit Sub
 
         ' The backup copies the file on disk as it was read, before the duplicate removal below
         ' changes anything in memory. The flag is read before the saved settings are reloaded on
@@ -140,6 +142,7 @@ Partial Public Class _MForm
             Dim ファイルクラス As New FSOクラス
             Dim f As Boolean
             f = ファイルクラス.既存ファイル開く_親父ファイル(ファイルパス, プラ親父)
+            If f = False Then Exit Sub
             If プラ親父.ポプリ設定.バックアップする_起動時 Then
                 ファイルコマンド実行_バックアップコピー_起動時(ファイルパス)
             End If

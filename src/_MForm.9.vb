@@ -302,8 +302,7 @@ Partial Public Class _MForm
                 ダイアログ.Color = ほげ.図形情報くん.文字情報上.文字色
             Next
         ElseIf 選択列リスト.Count = 1 Then
-            ' A single selected column or a single centre cell ends the command before the dialog
-            ' opens.
+            ' A single selected column ends the command before the dialog opens.
             Exit Sub
         ElseIf 選択行リスト.Count = 1 Then
             For Each 行番号 In 選択行リスト
@@ -318,7 +317,10 @@ Partial Public Class _MForm
                 ダイアログ.Color = セルL.文字書式.文字色
             Next
         ElseIf 選択セルリスト中.Count = 1 Then
-            Exit Sub
+            For Each R As 行列番号クラス In 選択セルリスト中
+                Dim セルC As セル文字クラス = プラ親父.指定セル中(R.列, R.行)
+                If IsNothing(セルC) = False Then ダイアログ.Color = セルC.文字書式.文字色
+            Next
 
         ElseIf 選択セルリスト右.Count = 1 Then
             For Each R As 行列番号クラス In 選択セルリスト右

@@ -840,10 +840,12 @@ Public Class 親父クラス
     Public Sub 安藤初期化()
         ' 参安藤さん is not saved with the chart. After a load it is Nothing until セット参照 is called.
         Me.参安藤さん.初期化()
+        Me.参安藤さん.ログ追加(Me.工程要素くん, "「初期状態」")
     End Sub
     Public Function 安藤里道実行(ByRef 引安藤 As 安藤里道構造体) As Boolean
-        Me.工程要素くん = 引安藤.ノード
-        ' The whole 工程要素くん is replaced by the node passed in. This always returns True.
+        Me.工程要素くん = 拡張.深コピ(Of 工程要素クラス)(引安藤.ノード)
+        ' The whole 工程要素くん is replaced by a copy of the node passed in, so later edits leave
+        ' the stored state as it was. This always returns True.
         Return True
     End Function
     '

@@ -29,10 +29,9 @@ Public Class ダイアログ_既定のセル文字スタイル
         LB右.Text = "・" & 右 & vbCrLf & "・" & 右位置
     End Sub
     ''' <summary>
-    ''' Without a reported change this returns Aはみだし rather than the style passed in, and the caller
-    ''' applies that value.
+    ''' Without a reported change this returns Nothing, and the caller leaves the setting as it is.
     ''' </summary>
-    Private Function スタイルバック(引スタイル As 宣言.種文字スタイル) As 宣言.種文字スタイル
+    Private Function スタイルバック(引スタイル As 宣言.種文字スタイル) As 宣言.種文字スタイル?
         Dim 位置 As New ダイアログフォントスタイル
         位置.セットスタイル(引スタイル)
         位置.ShowDialog()
@@ -40,7 +39,7 @@ Public Class ダイアログ_既定のセル文字スタイル
             変更しました = True
             Return 位置.決定スタイル
         Else
-            Return 宣言.種文字スタイル.Aはみだし
+            Return Nothing
         End If
 
     End Function
@@ -48,7 +47,7 @@ Public Class ダイアログ_既定のセル文字スタイル
     ''' While the anchor dialog asks for the shrink dialog, it is reopened with the original
     ''' position. Each reopening adds one call level.
     ''' </summary>
-    Private Function 基点バック(引位置 As 宣言.種文字位置) As 宣言.種文字位置
+    Private Function 基点バック(引位置 As 宣言.種文字位置) As 宣言.種文字位置?
         Dim 位置 As New ダイアログフォント文字位置
         位置.セット文字配置(引位置)
         位置.ShowDialog()
@@ -59,14 +58,14 @@ Public Class ダイアログ_既定のセル文字スタイル
                 変更しました = True
                 Return 位置.決定配置
             Else
-                ' 無指定 goes back to the caller, which applies it as the new anchor.
-                Return 宣言.種文字位置.無指定
+                ' Nothing goes back to the caller, which then leaves the anchor as it is.
+                Return Nothing
             End If
 
         End If
     End Function
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim 写し As 宣言.種文字スタイル = スタイルバック(参親父.アプリ設定.既定セル文字スタイル左)
+        Dim 写し As 宣言.種文字スタイル? = スタイルバック(参親父.アプリ設定.既定セル文字スタイル左)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新スタイルセット左(写し)
@@ -77,7 +76,7 @@ Public Class ダイアログ_既定のセル文字スタイル
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Dim 写し As 宣言.種文字スタイル = スタイルバック(参親父.アプリ設定.既定セル文字スタイル中)
+        Dim 写し As 宣言.種文字スタイル? = スタイルバック(参親父.アプリ設定.既定セル文字スタイル中)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新スタイルセット中(写し)
@@ -87,7 +86,7 @@ Public Class ダイアログ_既定のセル文字スタイル
     End Sub
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
-        Dim 写し As 宣言.種文字スタイル = スタイルバック(参親父.アプリ設定.既定セル文字スタイル右)
+        Dim 写し As 宣言.種文字スタイル? = スタイルバック(参親父.アプリ設定.既定セル文字スタイル右)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新スタイルセット右(写し)
@@ -97,7 +96,7 @@ Public Class ダイアログ_既定のセル文字スタイル
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim 写し As 宣言.種文字位置 = 基点バック(参親父.アプリ設定.既定セル文字基点左)
+        Dim 写し As 宣言.種文字位置? = 基点バック(参親父.アプリ設定.既定セル文字基点左)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新基点セット左(写し)
@@ -107,7 +106,7 @@ Public Class ダイアログ_既定のセル文字スタイル
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim 写し As 宣言.種文字位置 = 基点バック(参親父.アプリ設定.既定セル文字基点中)
+        Dim 写し As 宣言.種文字位置? = 基点バック(参親父.アプリ設定.既定セル文字基点中)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新基点セット中(写し)
@@ -116,7 +115,7 @@ Public Class ダイアログ_既定のセル文字スタイル
         End If
     End Sub
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        Dim 写し As 宣言.種文字位置 = 基点バック(参親父.アプリ設定.既定セル文字基点右)
+        Dim 写し As 宣言.種文字位置? = 基点バック(参親父.アプリ設定.既定セル文字基点右)
         If Not IsNothing(写し) Then
             変更しました = True
             参親父.新基点セット右(写し)

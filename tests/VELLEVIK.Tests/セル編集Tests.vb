@@ -167,6 +167,12 @@ Public Class セル編集Tests
             選ぶ(画面, 中, 5, 1, 6, 2)
             ダイアログに答えて実行(Sub() 画面.呼出コマンドセル背景色(), 色で(Color.Red))
             Assert.Equal(2, 工程.下行リスト(2).中セル背景リスト.Where(Function(b) b.背景 = Color.Red).Count())
+            ' 同じ行のほかのセルを塗っても赤は残り、塗り直したセルの背景は一つだけ
+            選ぶ(画面, 中, 8, 2)
+            ダイアログに答えて実行(Sub() 画面.呼出コマンドセル背景色(), 色で(Color.Blue))
+            選ぶ(画面, 中, 5, 2)
+            ダイアログに答えて実行(Sub() 画面.呼出コマンドセル背景色(), 色で(Color.Green))
+            Assert.Equal({Color.Red, Color.Blue, Color.Green}, 工程.下行リスト(2).中セル背景リスト.Select(Function(b) b.背景).ToArray())
             選ぶ(画面, 列見出し, 4, 0)
             ダイアログに答えて実行(Sub() 画面.呼出コマンドセル背景色(), 色で(Color.Green))
             Assert.Equal(Color.Green, 工程.中列リスト(4).ノンシリ背景)
@@ -194,8 +200,9 @@ Public Class セル編集Tests
             ダイアログに答えて実行(Sub() 画面.字ボ2サイズ.PerformClick(), で押す(Of ダイアログフォントサイズ)(Sub(d) d.Nフォント倍率.Value = 150, Function(d) d.BOKボタン))
             ダイアログに答えて実行(Sub() 画面.字ボ4配置.PerformClick(), で押す(Of ダイアログフォント文字位置)(Sub(d) d.R右下.Checked = True, Function(d) d.BOKボタン))
             ダイアログに答えて実行(Sub() 画面.字ボ5スタイル.PerformClick(), で押す(Of ダイアログフォントスタイル)(Sub(d) d.RスタイルB縮小.Checked = True, Function(d) d.BOKボタン))
+            ダイアログに答えて実行(Sub() 画面.字ボ3色.PerformClick(), 色で(Color.Blue))
             Dim 書式 = 親.指定セル中(7, 3).文字書式
-            Assert.Equal({"Serif", "150", "右下", "B自動縮小"}, {書式.指定フォント名, 書式.倍率.ToString(), 書式.文字位置.ToString(), 書式.スタイル.ToString()})
+            Assert.Equal({"Serif", "150", "右下", "B自動縮小", "Blue"}, {書式.指定フォント名, 書式.倍率.ToString(), 書式.文字位置.ToString(), 書式.スタイル.ToString(), 書式.文字色.Name})
             選ぶ(画面, 左, 2, 3)
             ダイアログに答えて実行(Sub() 画面.字ボ3色.PerformClick(), 色で(Color.Blue))
             Assert.Equal(Color.Blue, 親.指定セル左(2, 3).文字書式.文字色)
@@ -341,6 +348,36 @@ Public Class セル編集Tests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' セルの文字の表示設定：小ダイアログを閉じるだけなら既定のスタイルも基点も変えず何も言わない。選べばその値になり知らせる
+    ''' </summary>
+    <Fact>
+    Public Sub 既定のセル文字スタイルは小ダイアログのキャンセルで変わらない()
+        Using 画面 = メイン画面を作る()
+            Dim 設定 = 画面.プラ親父.アプリ設定
+            Dim 元 = {設定.既定セル文字スタイル右.ToString(), 設定.既定セル文字基点右.ToString()}
+            Dim 開いて押す = Function(ボタン As Func(Of ダイアログ_既定のセル文字スタイル, Button), 小 As Action(Of Form))
+                            Return ダイアログに答えて実行(Sub() 画面.呼出コマンドセル文字配置の規定値(),
+                                Sub(f)
+                                    If TypeOf f Is ダイアログ_既定のセル文字スタイル Then
+                                        f.BeginInvoke(Sub()
+                                                          ボタン(CType(f, ダイアログ_既定のセル文字スタイル)).PerformClick()
+                                                          f.Close()
+                                                      End Sub)
+                                    Else
+                                        小(f)
+                                    End If
+                                End Sub)
+                        End Function
+            Assert.Empty(開いて押す(Function(d) d.Button8, Sub(f) f.Close()))
+            Assert.Empty(開いて押す(Function(d) d.Button7, Sub(f) f.Close()))
+            Assert.Equal(元, {設定.既定セル文字スタイル右.ToString(), 設定.既定セル文字基点右.ToString()})
+            Assert.Equal({"備考欄の文字の配置を変更しました"}, 開いて押す(Function(d) d.Button8,
+                         で押す(Of ダイアログフォントスタイル)(Sub(d) d.RスタイルD枠内.Checked = True, Function(d) d.BOKボタン)))
+            Assert.Equal(宣言.種文字スタイル.D枠内に表示, 設定.既定セル文字スタイル右)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub 列メニューで休日を付け外しマスターモードでは休日設定を開く()
         Using 画面 = メイン画面を作る()
@@ -351,6 +388,14 @@ Public Class セル編集Tests
             Assert.True(親.アプリ設定.休日くん.判定ノンシリ休日です(日))
             画面.休日をやめるToolStripMenuItem.PerformClick()
             Assert.False(親.アプリ設定.休日くん.判定ノンシリ休日です(日))
+            ' 曜日で休みの日曜も、平日にすると指定作業日になる
+            Dim 日曜列 = 親.工程要素くん.中列リスト.FindIndex(Function(c) c.起算日.デートタイム.DayOfWeek = DayOfWeek.Sunday)
+            Dim 日曜 = 親.工程要素くん.中列リスト(日曜列).起算日.デートタイム
+            Assert.True(親.アプリ設定.休日くん.判定ノンシリ休日です(日曜))
+            選ぶ(画面, 列見出し, 日曜列, 0)
+            画面.休日をやめるToolStripMenuItem.PerformClick()
+            Assert.False(親.アプリ設定.休日くん.判定ノンシリ休日です(日曜))
+            Assert.True(親.アプリ設定.休日くん.判定指定作業日です(日曜))
             Dim 開いた As New List(Of String)
             共有メモリ.マスターモードです = True
             Try

@@ -109,6 +109,20 @@ Public Class ファイルTests
     End Sub
 
     ''' <summary>
+    ''' 起動の引数と同じ道筋で無いパスを開く：「ファイルが見つかりません。」だけを出し、今の工程表はそのままで履歴にも載らない
+    ''' </summary>
+    <Fact>
+    Public Sub 無いパスを開くと知らせるだけで今の工程表が残る()
+        Dim パス As String = Path.Combine(フォルダ, "無い.HTE")
+        Using 画面 = メイン画面を作る()
+            画面.プラ親父.現在画像ID = 4321
+            Assert.Equal({"ファイルが見つかりません。"}, メッセージに答えて実行(Sub() 画面.ファイルコマンド_指定ファイルパスを拡張子別に処理(パス)))
+            Assert.Equal(4321, 画面.プラ親父.現在画像ID)
+            Assert.DoesNotContain(パス, 共有メモリ.最近使ったファイルリスト)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' 起動時の「スタートします」ダイアログ：最近使ったファイルの一覧をダブルクリックするとそのファイルを開く
     ''' </summary>
     <Fact>

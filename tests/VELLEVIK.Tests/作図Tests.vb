@@ -170,6 +170,33 @@ Public Class 作図Tests
     End Sub
 
     ''' <summary>
+    ''' 図形メニュー：二つ選んで開くと端部円の項目は止まり、一つを右クリックして開き直すと使えて起点円が付く
+    ''' </summary>
+    <Fact>
+    Public Sub 図形メニューの端部円は一つ選んだ時だけ使える()
+        Using 画面 = メイン画面を作る()
+            For Each y In {100, 200}
+                ダイアログに答えて実行(Sub()
+                              画面.BtnモードD工程線.PerformClick()
+                              押す(画面, New Point(100, y))
+                              押す(画面, New Point(300, y))
+                          End Sub, 文字で答える(""))
+            Next
+            Dim 袋 = 布袋達(画面).Last()
+            画面.PB中下.選択布袋idリスト = 布袋達(画面).Select(Function(b) b.布袋ID).ToList()
+            画面.呼出コマンドCMS布袋(袋.布袋ID)
+            Assert.False(画面.T起点円.Enabled)
+            画面.CMS布袋.Close()
+            画面.BtnモードC選択.PerformClick()
+            押す(画面, 中ほど(袋), MouseButtons.Right)
+            Assert.True(画面.CMS布袋.Visible)
+            Assert.True(画面.T起点円.Enabled)
+            画面.T起点円.PerformClick()
+            Assert.Equal(種作図円形.円, 袋.図形情報くん.左円形)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' E-1, E-5～E-7, E-11：押して選び、コピーして下の行へ貼る（同じ長さ）。共有メモリへ写してファイルから貼る。削除ボタンで消え、空所を押すと選択が外れる
     ''' </summary>
     <Fact>

@@ -316,20 +316,30 @@ Public Class 設定Tests
     End Sub
 
     ''' <summary>
-    ''' J-1 元に戻す／やり直し：二度目の行の追加を取り消して一度目の後に戻し、やり直しでまた足す
-    ''' （起動直後の状態は記録されないので、最初の一手は取り消せない）
+    ''' J-1 元に戻す／やり直し：三度の行の追加を三度取り消すと起動直後の工程表に戻りボタンが止まり、三度やり直すとまた足す。
+    ''' 取り消しの後の新しい一手は、次の取り消しで消える
     ''' </summary>
     <Fact>
-    Public Sub 元に戻す_行の追加を取り消し_やり直す()
+    Public Sub 元に戻す_起動直後まで取り消し_やり直す_取り消し後の一手も取り消せる()
         Using 画面 = メイン画面を作る()
             Dim 行数 = Function() 画面.プラ親父.工程要素くん.下行リスト.Count
             Dim 元の行数 = 行数()
-            画面.コマンド指定行数追加(3)
-            画面.コマンド指定行数追加(2)
-            Assert.Equal(元の行数 + 5, 行数())
+            For Each 数 In {3, 2, 1}
+                画面.コマンド指定行数追加(数)
+            Next
+            For Each 数 In {5, 3, 0}
+                Assert.True(画面.元に戻すボタン2.Enabled)
+                画面.元に戻すボタン2.PerformClick()
+                Assert.Equal(元の行数 + 数, 行数())
+            Next
+            Assert.False(画面.元に戻すボタン2.Enabled)
+            For Each 数 In {3, 5, 6}
+                画面.やり直しボタン2.PerformClick()
+                Assert.Equal(元の行数 + 数, 行数())
+            Next
             画面.元に戻すボタン2.PerformClick()
-            Assert.Equal(元の行数 + 3, 行数())
-            画面.やり直しボタン2.PerformClick()
+            画面.コマンド指定行数追加(4)
+            画面.元に戻すボタン2.PerformClick()
             Assert.Equal(元の行数 + 5, 行数())
         End Using
     End Sub
