@@ -113,10 +113,10 @@ Public Class 印刷クラス
 
         印刷ダイア.UseEXDialog = True
 
-        ' The PDF route prints to a file through Microsoft Print to PDF and uses A3 whenever the
-        ' driver lists it, whatever the paper setting says.
+        ' The PDF route prints to a file through the printer named in the setting PDF出力プリンタ名
+        ' (Microsoft Print to PDF) and uses A3 whenever the driver lists it, whatever the paper setting says.
         If プラPDF印刷です Then
-            ぷら_PD.PrinterSettings.PrinterName = "Microsoft Print to PDF"
+            ぷら_PD.PrinterSettings.PrinterName = My.Settings.PDF出力プリンタ名
             ぷら_PD.PrinterSettings.PrintFileName = プラPDFパス
             ぷら_PD.PrinterSettings.PrintToFile = True
 

@@ -61,6 +61,15 @@ Namespace My
                 Return CType(Me("ライセンスキーWEB申請先URL"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("Microsoft Print to PDF")>
+        Public ReadOnly Property PDF出力プリンタ名() As String
+            Get
+                Return CType(Me("PDF出力プリンタ名"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
