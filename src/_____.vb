@@ -213,7 +213,9 @@ Public Class 印刷クラス
         参親父.色線文字くん.曜日ブラシ更新()
 
         'プリントさオブジェクト
-        Dim 描画範囲レクト As RectangleF = e.Graphics.VisibleClipBounds
+        ' Mono's printer Graphics gives an empty VisibleClipBounds (here and in 用紙の余白内レクト), and its PageBounds
+        ' stays upright on a landscape page: the page bounds, turned for landscape, stand in.
+        Dim 描画範囲レクト As RectangleF = If(Not e.Graphics.VisibleClipBounds.IsEmpty, e.Graphics.VisibleClipBounds, If(e.PageSettings.Landscape, New RectangleF(0, 0, e.PageBounds.Height, e.PageBounds.Width), e.PageBounds))
 
         Dim 印刷範囲高ピューリッツァー As Single = 描画範囲レクト.Height
 
@@ -639,7 +641,7 @@ Public Class 印刷クラス
     Private Function 用紙の余白内レクト(ByVal e As PrintPageEventArgs) As RectangleF
 
         Dim ぱ_印刷設定くん As 印刷設定クラス = 参親父.印刷設定くん
-        Dim 用紙レクト As RectangleF = e.Graphics.VisibleClipBounds
+        Dim 用紙レクト As RectangleF = If(Not e.Graphics.VisibleClipBounds.IsEmpty, e.Graphics.VisibleClipBounds, If(e.PageSettings.Landscape, New RectangleF(0, 0, e.PageBounds.Height, e.PageBounds.Width), e.PageBounds))
 
         ' The Integer conversion rounds each inset to a whole page unit.
         Dim 用紙の余白左x As Integer = CType(ぱ_印刷設定くん.帳票設定_用紙の余白左M - 3, Decimal) * 比率m2p

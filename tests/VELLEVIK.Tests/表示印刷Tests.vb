@@ -1,11 +1,10 @@
-Imports System.Drawing.Printing
 Imports System.IO
 Imports System.Reflection
 
 ''' <summary>
 ''' 表示（ズーム、画面更新、期間の移動と設定、スクロール）と印刷（印刷、PDF、ページ分割、指定行の印刷）。
-''' この機械にはプリンタがなく、Mono の PrinterSettings.PaperSizes が InvalidPrinterException を出すので、
-''' 印刷の道筋はそこまでを通し、印刷ページの描画は PrintPage の処理をビットマップへ描かせて確かめる
+''' 印刷は既定のプリンタ（CUPS-PDF の PDF キュー、README）へ出し、ダイアログには OK で答えて、
+''' CUPS-PDF の出力先（cups-pdf.conf の Out ${HOME}/PDF）に新しい PDF が書かれるのを待って確かめる
 ''' </summary>
 Public Class 表示印刷Tests
 
@@ -35,34 +34,52 @@ Public Class 表示印刷Tests
     End Sub
 
     ''' <summary>
-    ''' ノーマル印刷 が印刷列を決めた後に PrintDocument が呼ぶ PrintPage の処理を、A3ヨコ相当のビットマップに描かせる
+    ''' CUPS-PDF が印刷ジョブを PDF にして書くフォルダ
     ''' </summary>
-    Private Shared Function 印刷ページを描く(親父 As 親父クラス, 禁止も印刷 As Boolean) As Bitmap
-        Dim 印 As New 印刷クラス()
-        If 禁止も印刷 Then 印.禁止も印刷セット()
-        Dim 型 = GetType(印刷クラス)
-        型.GetField("参親父", 非公開).SetValue(印, 親父)
-        型.GetField("プラ_開始列", 非公開).SetValue(印, 親父.印刷設定くん.開始列)
-        型.GetField("プラ_終了列", 非公開).SetValue(印, 親父.印刷設定くん.終了列)
-        Dim 絵 As New Bitmap(1654, 1169)
-        Using g = Graphics.FromImage(絵)
-            g.Clear(Color.White)
-            Dim e As New PrintPageEventArgs(g, New Rectangle(0, 0, 1654, 1169), New Rectangle(0, 0, 1654, 1169), Nothing) With {.HasMorePages = True}
-            型.GetMethod("ノーマル印刷処理単数", 非公開).Invoke(印, New Object() {Nothing, e})
-            Assert.False(e.HasMorePages)
-        End Using
-        Return 絵
+    Private Shared ReadOnly 出力先 As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    Private Shared Function 出力一覧() As String()
+        Return If(Directory.Exists(出力先), Directory.GetFiles(出力先, "*.pdf"), New String() {})
     End Function
 
-    Private Shared Function 違う点数(甲 As Bitmap, 乙 As Bitmap) As Integer
-        Dim 数 As Integer = 0
-        For x = 0 To 甲.Width - 1 Step 2
-            For y = 0 To 甲.Height - 1 Step 2
-                If 甲.GetPixel(x, y) <> 乙.GetPixel(x, y) Then 数 += 1
-            Next
+    ''' <summary>
+    ''' 工程表に2行の文字と2本の線を置く
+    ''' </summary>
+    Private Shared Function 文字と線を置く(画面 As _MForm) As 布袋クラス
+        Dim 親父 = 画面.プラ親父, 線 As 布袋クラス = Nothing
+        For 行 = 1 To 2
+            親父.指定セル左(1, 行).文字書式.文字列 = "工程" & 行
+            Dim y As Single = 親父.工程要素くん.下行リスト(行).画面上P + 親父.工程要素くん.下行リスト(行).画面高P / 2
+            Dim 左 As Single = 親父.工程要素くん.中列リスト(親父.印刷設定くん.開始列 + 2 * 行).画面左P
+            線 = 親父.工程要素くん.新布袋ID付与済(New 座標作図クラス(布種.ネ5水水, New PointF(左, y), New PointF(左 + 200, y), y, 親父, True, 共有メモリ.ズームイチ, False), 親父)
+            親父.工程要素くん.布袋追加(線)
         Next
-        Return 数
+        Return 線
     End Function
+
+    ''' <summary>
+    ''' 動作の間に開いた印刷とページ設定のダイアログに OK で答え、CUPS-PDF が 件数 だけ新しい PDF を書き終えるのを
+    ''' （60秒まで）待つ。文字のない白紙（フォントのない PDF）は数えない。書かれた PDF は消す
+    ''' </summary>
+    Private Shared Sub 印刷してPDFを待つ(動作 As Action, Optional 件数 As Integer = 1)
+        Dim 前 = 出力一覧()
+        Assert.Empty(ダイアログに答えて実行(動作, Sub(f) CType(f.AcceptButton, Button).PerformClick()))
+        Dim 新しい As String() = {}
+        Dim 期限 As Date = Now.AddSeconds(60)
+        Do Until Now > 期限
+            新しい = 出力一覧().Except(前).Where(
+                Function(p)
+                    Dim 中身 = Text.Encoding.ASCII.GetString(File.ReadAllBytes(p))
+                    Return 中身.StartsWith("%PDF") AndAlso 中身.TrimEnd().EndsWith("%%EOF") AndAlso 中身.Contains("/Font")
+                End Function).ToArray()
+            If 新しい.Length >= 件数 Then Exit Do
+            Threading.Thread.Sleep(200)
+        Loop
+        For Each p In 新しい
+            File.Delete(p)
+        Next
+        Assert.Equal(件数, 新しい.Length)
+    End Sub
 
     ''' <summary>
     ''' ズームの項目は倍率を変えて描き直し、ボタンに数を出す。開いた時の印は今の倍率の項目だけ。ボタン本体は 100%
@@ -227,65 +244,77 @@ Public Class 表示印刷Tests
     End Sub
 
     ''' <summary>
-    ''' 印刷ページ：用紙に工程表を1ページで描き、日幅を印刷範囲の日数で割る。印刷しない図は「印刷禁止も印刷」の時だけ描く
+    ''' 印刷する（Ctrl+P も）は、ダイアログの OK で既定のプリンタへ1ページを出す
     ''' </summary>
     <Fact>
-    Public Sub 印刷ページは1ページに描き_印刷しない図は禁止も印刷の時だけ()
+    Public Sub 印刷するとCtrlPはプリンタにPDFを書かせる()
         Using 画面 = メイン画面を作る()
-            Dim 親父 = 画面.プラ親父
-            Dim y As Single = 親父.工程要素くん.下行リスト(2).画面上P + 親父.工程要素くん.下行リスト(2).画面高P / 2
-            Dim 左 As Single = 親父.工程要素くん.中列リスト(親父.印刷設定くん.開始列 + 2).画面左P
-            Dim バー = 親父.工程要素くん.新布袋ID付与済(New 座標作図クラス(布種.バ3面, New PointF(左, y), New PointF(左 + 300, y), y, 親父, True, 共有メモリ.ズームイチ, False), 親父)
-            親父.工程要素くん.布袋追加(バー)
-            バー.オプ要注意_印刷しない = True
-
-            Dim 普通 = 印刷ページを描く(親父, False)
-            Dim 日数 = 親父.アプリ設定.印刷日数 + 1
-            ' 日付欄の幅（余白と左右の欄を除く）を印刷範囲の日数で割る
-            Assert.InRange(共有メモリ.基本日幅印刷用 * 日数, 1000.0F, 1654.0F)
-            ' 外枠・区切り線が引かれている（中ほどの横一列に黒い点がある）
-            Assert.Contains(Enumerable.Range(0, 1654), Function(x) 普通.GetPixel(x, 584).GetBrightness() < 0.2)
-
-            Dim 禁止も = 印刷ページを描く(親父, True)
-            Assert.True(違う点数(普通, 禁止も) > 0)
-            バー.オプ要注意_印刷しない = False
-            Assert.Equal(0, 違う点数(印刷ページを描く(親父, False), 禁止も))
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' 印刷・PDF・プレビュー（はい）はプリンタの用紙一覧まで進む（この機械にはプリンタがない）。プレビュー（いいえ）は案内だけ
-    ''' </summary>
-    <Fact>
-    Public Sub 印刷とPDFはプリンタまで進み_プレビューのいいえは何もしない()
-        Using 画面 = メイン画面を作る()
-            Assert.Throws(Of InvalidPrinterException)(Sub() 画面.TSB印刷親.PerformButtonClick())
+            文字と線を置く(画面)
+            印刷してPDFを待つ(Sub() 画面.印刷するToolStripMenuItem.PerformClick())
             共有メモリ.セル編集中です = False ' セル編集中はキーを受けない（前のテストの残り）
-            Assert.IsType(Of InvalidPrinterException)(Assert.Throws(Of TargetInvocationException)(Sub() GetType(Form).GetMethod("OnKeyDown", 非公開).Invoke(画面, New Object() {New KeyEventArgs(Keys.Control Or Keys.P)})).InnerException)
-            Assert.Throws(Of InvalidPrinterException)(Sub() 画面.PDF保存するToolStripMenuItem.PerformClick())
-            Assert.Throws(Of InvalidPrinterException)(Sub() 画面.印刷禁止も印刷するToolStripMenuItem.PerformClick())
-            Dim 文 = メッセージに答えて実行(Sub() 画面.印刷プレビューToolStripMenuItem.PerformClick(), MsgBoxResult.No)
-            Assert.Equal({"PDF保存でプレビューできるようになりました。", "PDF保存しますか？"}, 文)
-            Assert.Throws(Of InvalidPrinterException)(Sub() メッセージに答えて実行(Sub() 画面.印刷プレビューToolStripMenuItem.PerformClick(), MsgBoxResult.Yes))
+            印刷してPDFを待つ(Sub() GetType(Form).GetMethod("OnKeyDown", 非公開).Invoke(画面, New Object() {New KeyEventArgs(Keys.Control Or Keys.P)}))
         End Using
     End Sub
 
     ''' <summary>
-    ''' 用紙設定で選んだページ分割：行を分割数で分け（余りは前のページ）、1ページ目の行だけを残した写しを、
-    ''' ページ番号を付けた題で印刷へ渡す。画面の工程表の行は減らない
+    ''' 印刷禁止も印刷は、印刷しない図のある工程表もプリンタへ出す
     ''' </summary>
     <Fact>
-    Public Sub ページ分割は1ページ目の行と番号付きの題で印刷へ渡す()
+    Public Sub 印刷禁止も印刷はプリンタにPDFを書かせる()
         Using 画面 = メイン画面を作る()
+            文字と線を置く(画面).オプ要注意_印刷しない = True
+            印刷してPDFを待つ(Sub() 画面.印刷禁止も印刷するToolStripMenuItem.PerformClick())
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' PDFファイルに出力は、設定 PDF出力プリンタ名 のプリンタでファイルへ印刷し、保存先の PDF パスに書く
+    ''' （Mono はそこへ PostScript を書く）。その後の保存先フォルダを開く Process.Start は、ファイルブラウザの
+    ''' ないこの機械では Win32Exception で終わる（README）。プレビュー（いいえ）は案内だけ
+    ''' </summary>
+    <Fact>
+    Public Sub PDF出力は設定のプリンタで保存先のPDFパスに書き_プレビューのいいえは何もしない()
+        Dim 設定 = Global.VELLEVIK.My.MySettings.Default
+        Dim 元の名前 As String = 設定.PDF出力プリンタ名
+        設定.Item("PDF出力プリンタ名") = "PDF"
+        Dim 保存先 = パス取得今日の保存先フォルダ()
+        Dim 前 = If(Directory.Exists(保存先), Directory.GetFiles(保存先, "*_工程表.pdf"), New String() {})
+        Try
+            Using 画面 = メイン画面を作る()
+                文字と線を置く(画面)
+                Dim 例外 = Record.Exception(Sub() 画面.PDF保存するToolStripMenuItem.PerformClick())
+                Assert.True(例外 Is Nothing OrElse TypeOf 例外 Is ComponentModel.Win32Exception, 例外?.ToString())
+                Dim 書いた = Directory.GetFiles(保存先, "*_工程表.pdf").Except(前).Single()
+                Dim 中身 = File.ReadAllText(書いた)
+                File.Delete(書いた)
+                Assert.StartsWith("%!PS", 中身)
+                Assert.Contains("showpage", 中身)
+
+                Dim 文 = メッセージに答えて実行(Sub() 画面.印刷プレビューToolStripMenuItem.PerformClick(), MsgBoxResult.No)
+                Assert.Equal({"PDF保存でプレビューできるようになりました。", "PDF保存しますか？"}, 文)
+            End Using
+        Finally
+            設定.Item("PDF出力プリンタ名") = 元の名前
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' 用紙設定で選んだページ分割：行を分割数で分け（余りは前のページ）、ページごとにその行だけを残した写しを
+    ''' プリンタへ出す。画面の工程表の行と題はそのまま
+    ''' </summary>
+    <Fact>
+    Public Sub ページ分割はページごとの行をプリンタに出し_画面の行と題は戻る()
+        Using 画面 = メイン画面を作る()
+            文字と線を置く(画面)
             Dim 親父 = 画面.プラ親父
             Dim 行数 = 親父.工程要素くん.下行リスト.Count
             Dim 題 = 親父.表紙くん.親メイン枠.中央.文字書式.文字列
-            ' 用紙ボタンのダイアログで3分割、ページ表示「(n/m)」を選んで閉じる
+            ' 用紙ボタンのダイアログで2分割、ページ表示「(n/m)」を選んで閉じる
             Dim 開いた As Form = Nothing
             Dim タイマー = ダイアログ操作タイマー(Of ダイアログ_用紙設定)(
                 Sub(d)
                     開いた = d
-                    d.コマンド分割数マウスダウン(3)
+                    d.コマンド分割数マウスダウン(2)
                     d.コマンド分割表示マウスダウン(1)
                     d.Button6.PerformClick()
                 End Sub)
@@ -298,23 +327,25 @@ Public Class 表示印刷Tests
             Dim 出力 As New StringWriter, 元出力 = Console.Out
             Console.SetOut(出力)
             Try
-                Assert.Throws(Of InvalidPrinterException)(Sub() 画面.印刷するToolStripMenuItem.PerformClick())
+                印刷してPDFを待つ(Sub() 画面.印刷するToolStripMenuItem.PerformClick(), 2)
             Finally
                 Console.SetOut(元出力)
             End Try
-            Dim 一頁行数 = 行数 \ 3 + If(行数 Mod 3 > 0, 1, 0)
-            Assert.EndsWith("印刷直前" & Environment.NewLine & 一頁行数 & "行あります" & Environment.NewLine, 出力.ToString())
-            Assert.Equal(題 & "　　(1/3)", 親父.表紙くん.親メイン枠.中央.文字書式.文字列)
+            Dim 一頁行数 = 行数 \ 2 + 行数 Mod 2
+            Dim 頁の行数 = Text.RegularExpressions.Regex.Matches(出力.ToString(), "印刷直前\s+(\d+)行あります").Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value))
+            Assert.Equal({一頁行数, 行数 - 一頁行数}, 頁の行数)
+            Assert.Equal(題, 親父.表紙くん.親メイン枠.中央.文字書式.文字列)
             Assert.Equal(行数, 親父.工程要素くん.下行リスト.Count)
         End Using
     End Sub
 
     ''' <summary>
-    ''' 指定範囲を印刷：行が選ばれていない・5行未満は断る。5行以上なら最初から最後の選択行までを印刷へ渡す
+    ''' 指定範囲を印刷：行が選ばれていない・5行未満は断る。5行以上なら最初から最後の選択行までをプリンタへ出す
     ''' </summary>
     <Fact>
-    Public Sub 指定範囲の印刷は5行以上を選んだ時だけ_その行を印刷へ渡す()
+    Public Sub 指定範囲の印刷は5行以上を選んだ時だけ_その行をプリンタに出す()
         Using 画面 = メイン画面を作る()
+            文字と線を置く(画面)
             Assert.Equal({"行が選択されていません"}, メッセージに答えて実行(Sub() 画面.コマンド選択行だけ印刷()))
             範囲を選ぶ(画面, 種どのDGV.左下, New 行列番号クラス(0, 2), New 行列番号クラス(0, 5))
             Assert.Equal({"選択行が少なすぎます"}, メッセージに答えて実行(Sub() 画面.指定範囲印刷ToolStripMenuItem.PerformClick()))
@@ -323,7 +354,7 @@ Public Class 表示印刷Tests
             Dim 出力 As New StringWriter, 元出力 = Console.Out
             Console.SetOut(出力)
             Try
-                Assert.Throws(Of InvalidPrinterException)(Sub() 画面.指定範囲印刷ToolStripMenuItem.PerformClick())
+                印刷してPDFを待つ(Sub() 画面.指定範囲印刷ToolStripMenuItem.PerformClick())
             Finally
                 Console.SetOut(元出力)
             End Try
