@@ -38,10 +38,6 @@ Public Class 表示印刷Tests
     ''' </summary>
     Private Shared ReadOnly 出力先 As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
-    Private Shared Function 出力一覧() As String()
-        Return If(Directory.Exists(出力先), Directory.GetFiles(出力先, "*.pdf"), New String() {})
-    End Function
-
     ''' <summary>
     ''' 工程表に2行の文字と2本の線を置く
     ''' </summary>
@@ -59,16 +55,18 @@ Public Class 表示印刷Tests
 
     ''' <summary>
     ''' 動作の間に開いた印刷とページ設定のダイアログに OK で答え、CUPS-PDF が 件数 だけ新しい PDF を書き終えるのを
-    ''' （60秒まで）待つ。文字のない白紙（フォントのない PDF）は数えない。書かれた PDF は消す
+    ''' （60秒まで）待つ。CUPS のジョブ番号は振り直されることがあり、同じ名前で上書きされるので、書かれた時刻で見る。
+    ''' 文字のない白紙（フォントのない PDF）は数えない。書かれた PDF は消す
     ''' </summary>
     Private Shared Sub 印刷してPDFを待つ(動作 As Action, Optional 件数 As Integer = 1)
-        Dim 前 = 出力一覧()
+        Dim 開始 As Date = Now.AddSeconds(-1)
         Assert.Empty(ダイアログに答えて実行(動作, Sub(f) CType(f.AcceptButton, Button).PerformClick()))
         Dim 新しい As String() = {}
         Dim 期限 As Date = Now.AddSeconds(60)
         Do Until Now > 期限
-            新しい = 出力一覧().Except(前).Where(
+            新しい = If(Directory.Exists(出力先), Directory.GetFiles(出力先, "*.pdf"), New String() {}).Where(
                 Function(p)
+                    If File.GetLastWriteTime(p) < 開始 Then Return False
                     Dim 中身 = Text.Encoding.ASCII.GetString(File.ReadAllBytes(p))
                     Return 中身.StartsWith("%PDF") AndAlso 中身.TrimEnd().EndsWith("%%EOF") AndAlso 中身.Contains("/Font")
                 End Function).ToArray()
