@@ -623,6 +623,7 @@ Public Class ハンドルクラス
                                         il.Location = New Point(参布袋.画面起点.X, il.Location.Y)
                                     End If
                                     参PB.ハンドルドロップ移動ピンポイント(参布袋, il.Location)
+                                    ドラッグ初期化()
                                     Exit Sub
                                 Case Else
                             End Select
@@ -929,7 +930,7 @@ Public Class ハンドルクラス
                 H字下.Font = 引布袋.図形情報くん.文字情報下.採用フォント(引親父, ズームイチ)
                 H字下.AutoSize = True
                 H字下.Text = 引布袋.文字列下プロパ
-                H字上.TextAlign = ContentAlignment.TopCenter
+                H字下.TextAlign = ContentAlignment.TopCenter
                 If H字下.Text = "" Then
                     H字下.AutoSize = False
                     H字下.Height = ハンドルサイズ文字
