@@ -1242,7 +1242,7 @@ Module 標準
 
 
         ' ファイルを開くコモンダイアログを表示する
-        Dim ofd As OpenFileDialog = New OpenFileDialog()
+        Using ofd As OpenFileDialog = New OpenFileDialog()
 
         ofd.FileName = ""
         If IO.Directory.Exists(初期フォルダ) Then
@@ -1271,6 +1271,7 @@ Module 標準
 
         End If
         Return ""
+        End Using
 
     End Function
 
@@ -1278,7 +1279,7 @@ Module 標準
 
 
         ' ファイルを開くコモンダイアログを表示する
-        Dim ofd As OpenFileDialog = New OpenFileDialog()
+        Using ofd As OpenFileDialog = New OpenFileDialog()
 
         ofd.FileName = ""
         If IO.Directory.Exists(初期フォルダ) Then
@@ -1297,6 +1298,7 @@ Module 標準
             Return ofd.FileName
         End If
         Return ""
+        End Using
 
     End Function
 
@@ -1717,9 +1719,10 @@ Module 標準
 
             Dim fmt As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
             ' FileMode.Create overwrites. Any failure shows one generic message and returns False.
-            Dim f As New IO.FileStream(保存先ファイルフルパス, System.IO.FileMode.Create)
+            Using f As New IO.FileStream(保存先ファイルフルパス, System.IO.FileMode.Create)
             fmt.Serialize(f, オブジェクト)
             f.Close()
+            End Using
             Return True
         Catch ex As Exception
             MsgBox("不明のエラーです。要素を保存できません")
@@ -1757,8 +1760,8 @@ Module 標準
     Function 判定システム上書込不可ならtrue(パス As String) As Boolean
         Dim 戻り値 As Boolean = False
 
-        ' The Finally deletes T.txt in the folder whether or not it was there before the probe.
-        Dim テスト用ファイル As String = Path.Combine(パス, "T.txt")
+        ' The Finally deletes the probe file, which has a random name, if it was created.
+        Dim テスト用ファイル As String = Path.Combine(パス, Path.GetRandomFileName())
         Try
             Try
                 Dim w As StreamWriter = New StreamWriter(テスト用ファイル, True)
@@ -1769,7 +1772,7 @@ Module 標準
             End Try
         Finally
             ' テストファイルは削除する
-            File.Delete(テスト用ファイル)
+            If File.Exists(テスト用ファイル) Then File.Delete(テスト用ファイル)
         End Try
 
         Return 戻り値
