@@ -13,7 +13,7 @@ Public Class なにするダイアログ
         ' The dialog starts small so only the button row shows. 最近使ったファイルセット enlarges it to reveal
         ' the list.
         Me.Height = 152
-        Me.Width = 515
+        Me.Width = 779
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
