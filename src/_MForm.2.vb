@@ -270,9 +270,13 @@ Partial Public Class _MForm
         プラ親父.工程要素くん.ノンシリ更新_図形座標更新(プラ親父)
         プラ親父.工程要素くん.ノンシリ更新_列曜日背景(プラ親父)
         プラ親父.工程要素くん.ノンシリ更新_列背景更新(プラ親父)
+        オーナー描画.マイペン_ヨコ罫線ヘッダー?.Dispose()
         オーナー描画.マイペン_ヨコ罫線ヘッダー = New Pen(Color.Gray, 1)
+        オーナー描画.マイペン_区切り線?.Dispose()
         オーナー描画.マイペン_区切り線 = New Pen(Color.Black, 2)
+        オーナー描画.マイペン_外枠線?.Dispose()
         オーナー描画.マイペン_外枠線 = New Pen(Color.Black, 2)
+        オーナー描画.マイペン_工程線?.Dispose()
         オーナー描画.マイペン_工程線 = New Pen(Color.Black, 4)
 
     End Sub
@@ -579,9 +583,12 @@ Partial Public Class _MForm
             Dim 所在 As New Rectangle(0, 0, ラベル.Width, ラベル.Height)
             If 所在.Width = 0 Then Exit Sub
             Dim XPC_ラベルの大きさビットマップ As New Bitmap(ラベル.Width, ラベル.Height)
-            Dim XPC_ラベルの大きさGデイ As System.Drawing.Graphics = Graphics.FromImage(XPC_ラベルの大きさビットマップ)
-            タイトルくん.描画(XPC_ラベルの大きさGデイ, 所在, 採用強制比率, プラ親父.表紙くん.親メイン枠, プラ親父, False)
+            Using XPC_ラベルの大きさGデイ As System.Drawing.Graphics = Graphics.FromImage(XPC_ラベルの大きさビットマップ)
+                タイトルくん.描画(XPC_ラベルの大きさGデイ, 所在, 採用強制比率, プラ親父.表紙くん.親メイン枠, プラ親父, False)
+            End Using
+            Dim 旧画像 As Image = ラベル.Image
             ラベル.Image = XPC_ラベルの大きさビットマップ
+            If 旧画像 IsNot Nothing Then 旧画像.Dispose()
         Catch ex As Exception
             MsgBox("見本工房です。タイトル描画でエラーが出ました。バグの連絡をいただけると助かります。")
         End Try
