@@ -184,6 +184,8 @@ Partial Public Class _MForm
             Case Keys.S
                 If e.KeyCode = Keys.S AndAlso e.Control Then
                     ファイルコマンド_上書き保存()
+                    e.Handled = True
+                    Exit Sub
                 End If
             Case Keys.Z
                 If e.KeyCode = Keys.Z AndAlso e.Control Then
@@ -346,17 +348,18 @@ Partial Public Class _MForm
             Else
                 Select Case 行要素.パブ行属性
                     Case 宣言.行属性.P文字リスト
-                        Dim ダイアログ As New ダイアログ_文字リスト(行要素)
-                        ダイアログ.ShowDialog()
-                        If ダイアログ.直接編集する Then
-                            コマンド_セル編集開始テキスト呼出(Keys.None, True)
-                            Exit Sub
-                        ElseIf ダイアログ.変更しました Then
-                            Me.セルTB_イベント文字列編集した(どのDGV, セル, ダイアログ.決定文字列)
-                            Exit Sub
-                        Else
-                            Exit Sub
-                        End If
+                        Using ダイアログ As New ダイアログ_文字リスト(行要素)
+                            ダイアログ.ShowDialog()
+                            If ダイアログ.直接編集する Then
+                                コマンド_セル編集開始テキスト呼出(Keys.None, True)
+                                Exit Sub
+                            ElseIf ダイアログ.変更しました Then
+                                Me.セルTB_イベント文字列編集した(どのDGV, セル, ダイアログ.決定文字列)
+                                Exit Sub
+                            Else
+                                Exit Sub
+                            End If
+                        End Using
                     Case 宣言.行属性.R数値行
                         呼出コマンドCMS数値()
                         Exit Sub
