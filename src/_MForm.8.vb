@@ -409,7 +409,6 @@ Partial Public Class _MForm
                         出したセル文字くん.文字書式.文字列 = 開始番号.ToString
                         文字くんリスト.Add(出したセル文字くん)
                         開始番号 += 1
-                        文字くんリスト.Add(出したセル文字くん)
                     End If
 
                 Else
@@ -417,7 +416,6 @@ Partial Public Class _MForm
                     出したセル文字くん.文字書式.文字列 = 開始番号.ToString
                     文字くんリスト.Add(出したセル文字くん)
                     開始番号 += 1
-                    文字くんリスト.Add(出したセル文字くん)
                 End If
 
             Next
@@ -763,6 +761,7 @@ Partial Public Class _MForm
         If ダイアログくん.線太さ設定を呼び出す = True Then
             呼出コマンド_既定線の印刷太さ()
         End If
+        ダイアログくん.Dispose()
 
     End Sub
 
@@ -796,6 +795,7 @@ Partial Public Class _MForm
         If ダイアログくん.線太さ設定を呼び出す = True Then
             呼出コマンド_既定線の印刷太さ()
         End If
+        ダイアログくん.Dispose()
 
     End Sub
 
