@@ -51,6 +51,8 @@ Partial Public Class _MForm
             'しません
         End If
 
+        ダイアログX.Dispose()
+
         '全描画更新
         画面更新_ボタン更新()
 
@@ -195,6 +197,8 @@ Partial Public Class _MForm
         行属性M年間文字.Checked = False
         行属性Nタテ線なし.Checked = False
         行属性O背景なし.Checked = False
+        行属性P文字リストボタン.Checked = False
+        行属性R数値行ボタン.Checked = False
 
 
         If 選択行リスト.Count = 1 Then
