@@ -421,10 +421,10 @@ Public Class 宣言
     End Function
     Public Shared Function 標準印刷サイズP_ズーム後(フラグ As 種用紙サイズ, ズーム100 As Integer) As SizeF
 
-        Dim 比率横 As Decimal = 標準印刷サイズP(フラグ).Height * ズーム100 / 100
+        Dim 比率横 As Decimal = 標準印刷サイズP(フラグ).Width * ズーム100 / 100
         Dim 比率タテ As Decimal = 標準印刷サイズP(フラグ).Height * ズーム100 / 100
 
-        Return New SizeF(比率タテ, 比率横)
+        Return New SizeF(比率横, 比率タテ)
 
     End Function
 
@@ -719,7 +719,7 @@ Public Class 宣言
 
         Dim 保存確認 As Boolean = ふそ.バックアップ保存_親父(引親父, バックアップファイルフルパス)
 
-        Return True
+        Return 保存確認
 
     End Function
 
