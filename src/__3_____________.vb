@@ -87,8 +87,11 @@ Public Class ダイアログ_規定値設定_罫線
 
         G.DrawLine(ペン, hyoujiX, hyoujiY, hyoujiX2, hyoujiY)
 
+        ペン.Dispose()
         G.Dispose()
+        Dim 旧画像 As Image = ラベル.Image
         ラベル.Image = B
+        If 旧画像 IsNot Nothing Then 旧画像.Dispose()
     End Sub
 
     Private Sub LA外周枠_MouseDown(sender As Object, e As MouseEventArgs) Handles LB項目区切り.MouseDown, LCタイトル１.MouseDown, LA外周枠.MouseDown, LDタイトル２.MouseDown, LE横線.MouseDown, LF日割線.MouseDown, LG月割線.MouseDown
