@@ -217,8 +217,7 @@ DialogResult.OK Then
         '　形式ファイル
         'データへの変換
 
-        SaveToBinaryFile(引親父.表紙くん, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(引親父.表紙くん, 仮ファイルフルパス)
     End Function
 
 
@@ -409,42 +408,35 @@ DialogResult.OK Then
         End If
     End Function
     Public Function ファイル保存_クリップボード布袋達リスト(ByVal 仮ファイルフルパス As String, 仮データ As 布袋たちクラス) As Boolean
-        SaveToBinaryFile(仮データ, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(仮データ, 仮ファイルフルパス)
     End Function
     Public Function ファイル保存_クリップボード行リスト(ByVal 仮ファイルフルパス As String, 仮データ As List(Of 行要素クラス)) As Boolean
         '保存　選択ブロック要素
         'データへの変換
-        SaveToBinaryFile(仮データ, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(仮データ, 仮ファイルフルパス)
     End Function
     Public Function ファイル保存_帳票設定(ByVal 仮ファイルフルパス As String, 引設定 As アプリ帳票設定クラス) As Boolean
-        SaveToBinaryFile(引設定, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(引設定, 仮ファイルフルパス)
     End Function
     Public Function ファイル保存_動作設定(ByVal 仮ファイルフルパス As String, 引設定 As ポプリ動作設定クラス) As Boolean
-        SaveToBinaryFile(引設定, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(引設定, 仮ファイルフルパス)
     End Function
 
     Public Function ファイル保存_子明細(ByVal 仮ファイルフルパス As String, 仮リスト As List(Of 工程要素クラス)) As Boolean
         'データへの変換
-        SaveToBinaryFile(仮リスト, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(仮リスト, 仮ファイルフルパス)
     End Function
 
     Public Function ファイル保存_カレンダー(ByVal 仮ファイルフルパス As String, 仮休日 As 休日クラス) As Boolean
-        SaveToBinaryFile(仮休日, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(仮休日, 仮ファイルフルパス)
     End Function
     Public Function 現在ファイル保存_動作設定(ByRef 引親父 As 親父クラス, ByVal 仮ファイルフルパス As String) As Boolean
         '　形式ファイル
         'データへの変換
-        SaveToBinaryFile(引親父.ポプリ設定, 仮ファイルフルパス)
-        Return True
+        Return SaveToBinaryFile(引親父.ポプリ設定, 仮ファイルフルパス)
     End Function
     Public Function 現在ファイル保存_帳票設定(ByRef 引親父 As 親父クラス, ByVal 仮ファイルフルパス As String) As Boolean
-        SaveToBinaryFile(引親父.アプリ設定, 仮ファイルフルパス)
+        If SaveToBinaryFile(引親父.アプリ設定, 仮ファイルフルパス) = False Then Return False
         ' 　形式ファイル
         'データへの変換
         Return True
@@ -453,16 +445,14 @@ DialogResult.OK Then
         '　形式ファイル
         'データへの変換
         Dim 仮ファイル As String = バックアップファイルパス
-        SaveToBinaryFile(引親父, 仮ファイル)
-        Return True
+        Return SaveToBinaryFile(引親父, 仮ファイル)
     End Function
 
     Public Function 現在ファイル保存_親父だけ(ByRef 引親父 As 親父クラス) As Boolean
         '　形式ファイル
         'データへの変換
         Dim 仮ファイル As String = 引親父.現在ファイルフルパス
-        SaveToBinaryFile(引親父, 仮ファイル)
-        Return True
+        Return SaveToBinaryFile(引親父, 仮ファイル)
     End Function
 
     Public Function 既存ファイル開く_親父ファイル(ByVal 仮ファイルフルパス As String, ByRef 引親父 As 親父クラス) As Boolean
@@ -549,18 +539,19 @@ DialogResult.OK Then
         End Try
     End Function
     Public Shared Function LoadFromBinaryFile(ByVal path As String) As Object
+        Dim obj As Object
         'ファイルを開く
-        Dim f As New System.IO.FileStream(
+        Using f As New System.IO.FileStream(
             path,
             System.IO.FileMode.Open,
             System.IO.FileAccess.Read)
-        'デシリアライズ　 復元
-        Dim bf As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter =
-            New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-        Dim obj As Object = DirectCast(bf.Deserialize(f), Object)
-        'ファイルを閉じる
-        f.Close()
-        f.Dispose()
+            'デシリアライズ　 復元
+            Dim bf As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter =
+                New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+            obj = DirectCast(bf.Deserialize(f), Object)
+            'ファイルを閉じる
+            f.Close()
+        End Using
         Return obj
     End Function
     Public Shared Function SaveToBinaryFile(ByVal obj As Object, ByVal path As String) As Boolean
@@ -573,7 +564,7 @@ DialogResult.OK Then
             End If
 
             'ファイルを開く
-            Dim f As New System.IO.FileStream(
+            Using f As New System.IO.FileStream(
                 path,
                 System.IO.FileMode.Create,
                 System.IO.FileAccess.Write)
@@ -583,7 +574,7 @@ DialogResult.OK Then
             bf.Serialize(f, obj)
             'ファイルを閉じる
             f.Close()
-            f.Dispose()
+            End Using
             Return True
         Catch ex As Exception
             Return False
@@ -605,6 +596,7 @@ DialogResult.OK Then
                 Next
             Catch ex As Exception
                 MsgBox("ファイル削除時エラー")
+                Return False
             End Try
             r = True
 
