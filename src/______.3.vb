@@ -10,8 +10,9 @@ Module 画像処理関係
         Try
             Dim swn As New RectangleF(0, 0, 幅, 高)
             新イメージ = New Bitmap(CInt(swn.Width), CInt(swn.Height))
-            Dim draw As Graphics = Graphics.FromImage(新イメージ)
-            draw.DrawImage(イメージ, swn)
+            Using draw As Graphics = Graphics.FromImage(新イメージ)
+                draw.DrawImage(イメージ, swn)
+            End Using
             Return 新イメージ
         Catch ex As Exception
             Return New Bitmap(My.Resources.読込エラー, 幅, 高)
@@ -23,9 +24,10 @@ Module 画像処理関係
         Try
             Dim swn As New RectangleF(0, 0, 幅, 高)
             新イメージ = New Bitmap(CInt(swn.Width), CInt(swn.Height))
-            Dim draw As Graphics = Graphics.FromImage(新イメージ)
-            draw.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-            draw.DrawImage(イメージ, swn)
+            Using draw As Graphics = Graphics.FromImage(新イメージ)
+                draw.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                draw.DrawImage(イメージ, swn)
+            End Using
             Return 新イメージ
         Catch ex As Exception
             Return New Bitmap(My.Resources.読込エラー, 幅, 高)
@@ -41,7 +43,7 @@ Module 画像処理関係
             Using FS As System.IO.FileStream = System.IO.File.OpenRead(フルパス)
                 ' Image.FromStream needs the stream open while the image is used, so all drawing
                 ' stays inside the Using block.
-                Dim Gazo As Image = Image.FromStream(FS, False, False)
+                Using Gazo As Image = Image.FromStream(FS, False, False)
                 Dim 原幅 As Integer = Gazo.Width
                 Dim 原高 As Integer = Gazo.Height
                 ' The longer side gets 長辺 and the other keeps the ratio, e.g. 3000x4000 with 800
@@ -55,12 +57,15 @@ Module 画像処理関係
                 End If
                 Dim swn As New RectangleF(0, 0, 幅, 高さ)
                 Dim DestinationBitmap As New Bitmap(CInt(swn.Width), CInt(swn.Height))
-                Dim graph As Graphics = Graphics.FromImage(DestinationBitmap)
-                graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                graph.DrawImage(Gazo, swn)
+                Using graph As Graphics = Graphics.FromImage(DestinationBitmap)
+                    graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                    graph.DrawImage(Gazo, swn)
+                End Using
                 Return DestinationBitmap
+                End Using
             End Using
         Catch ex As Exception
+            If 幅 <= 0 Or 高さ <= 0 Then Return New Bitmap(My.Resources.読込エラー)
             Return New Bitmap(My.Resources.読込エラー, 幅, 高さ)
         End Try
     End Function
@@ -76,12 +81,14 @@ Module 画像処理関係
                 高さ = Gazo.Height * パーセント / 100.0
                 Dim swn As New RectangleF(0, 0, 幅, 高さ)
                 Dim DestinationBitmap As New Bitmap(CInt(swn.Width), CInt(swn.Height))
-                Dim graph As Graphics = Graphics.FromImage(DestinationBitmap)
-                graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                graph.DrawImage(Gazo, swn)
+                Using graph As Graphics = Graphics.FromImage(DestinationBitmap)
+                    graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                    graph.DrawImage(Gazo, swn)
+                End Using
                 Return DestinationBitmap
             End Using
         Catch ex As Exception
+            If 幅 <= 0 Or 高さ <= 0 Then Return New Bitmap(My.Resources.読込エラー)
             Return New Bitmap(My.Resources.読込エラー, 幅, 高さ)
         End Try
     End Function
