@@ -13,7 +13,7 @@
 
     Public Sub ノンシリ更新規定値登録用(ByVal ハッチ番号 As Object)
         Dim スタイル As Drawing2D.HatchStyle = ハッチクラス.ハッチスタイル(ハッチ番号)
-        If Me.ハッチ番号 > 1 Then
+        If CInt(ハッチ番号) > 1 Then
             Me.ノンシリブラシ = New Drawing2D.HatchBrush(スタイル, Me.ハッチ色, Me.背景色)
         Else
             Me.ノンシリブラシ = New SolidBrush(Me.背景色)
@@ -47,10 +47,10 @@
             ' Dots are half a pixel, so tiles stay tiny. For number 2, CInt(0.5 × 8) = 4 gives a 4
             ' × 4 pixel tile with two dots.
             Dim 単位 As Single = 0.5
-            ' Every case below replaces this bitmap and Graphics, because the range check lets
+            ' Every case below sets this bitmap and Graphics, because the range check lets
             ' only 2 to 8 reach the Select.
-            Dim オリジナルビットマップ As New Bitmap(2, 2)
-            Dim 描画場所 As Graphics = Graphics.FromImage(オリジナルビットマップ)
+            Dim オリジナルビットマップ As Bitmap = Nothing
+            Dim 描画場所 As Graphics = Nothing
             Select Case Me.ハッチ番号
                 Case 2
                     オリジナルビットマップ = New Bitmap(CInt(単位 * 8), CInt(単位 * 8))
@@ -97,6 +97,7 @@
                     描画場所.FillRectangle(小さいブラシ, New RectangleF(単位, 単位, 単位, 単位))
             End Select
             描画場所.Dispose()
+            小さいブラシ.Dispose()
             ' WrapMode.Tile repeats the small bitmap across the filled area.
             Me.ノンシリブラシ印刷用 = New TextureBrush(オリジナルビットマップ, System.Drawing.Drawing2D.WrapMode.Tile)
         Else
