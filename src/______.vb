@@ -132,7 +132,11 @@ Public Class ダイアログ_スタンプ
                 g.DrawString(文字, フォント白黒, オーナー描画.マイブラシ_黒, mRect, オーナー描画.SF中中)
         End Select
         g.Dispose()
+        フォント白黒.Dispose()
+        フォント記号.Dispose()
+        Dim 旧画像 As Image = ラベル.Image
         ラベル.Image = oImage
+        If 旧画像 IsNot Nothing Then 旧画像.Dispose()
     End Sub
 
     Private Sub CheckBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles CheckBox1.MouseDown
