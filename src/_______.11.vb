@@ -289,7 +289,7 @@ Public Class タイトル枠編集ダイアログ
                 DGV.Rows(0).Height = 上高
                 下高 = 本文高 - 上高
                 If 下高 < 1 Then 下高 = 1
-                DGV.Rows(1).Height = 本文高 - 上高
+                DGV.Rows(1).Height = 下高
 
                 DGV.Columns(0).Width = プラ本文幅
 
@@ -1188,6 +1188,8 @@ Public Class タイトル枠編集ダイアログ
                         e.Graphics.FillRectangle(マイブラシ_白, プラ絶対枠)
                     End If
                     e.Graphics.DrawString(st, ft, fc, プラ絶対枠, sf)
+                    fc.Dispose()
+                    sf.Dispose()
 
 
                     ' Content foreground and border are left out so the grid draws neither its own
