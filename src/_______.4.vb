@@ -1512,6 +1512,7 @@ Public Class 座標作図クラス
             Dim みぎ = 取得_直線と円の交点(端部矢印2, 端部矢印3, hokan)
             Dim points = {ひだり, 端部矢印2, みぎ}
             g.FillPolygon(brus, points)
+            brus.Dispose()
         Else
             ' This sets DashStyle to Solid on the caller's pen and does not set it back. A dotted
             ' line therefore has to be drawn before its head, as 工程_線描画_接0点線 does.
@@ -1650,6 +1651,8 @@ Public Class 座標作図クラス
             pa.AddPolygon(kyokun225)
             Dim rr = New Region(pa)
             g.FillRegion(ブラシ, rr)
+            rr.Dispose()
+            pa.Dispose()
         End If
         ' The outline runs along the outer arc and back along the inner arc in reverse (start +
         ' sweep, −sweep). The two arcs join into one closed band before the head lines are added.
@@ -1660,6 +1663,7 @@ Public Class 座標作図クラス
         pach.AddLines(rirLINE)
         pach.CloseFigure()
         g.DrawPath(ペン, pach)
+        pach.Dispose()
 
     End Sub
 
@@ -1967,7 +1971,7 @@ Public Class 座標作図クラス
     Public Sub 工程_線描画_図95びっくり(オプション番号 As Integer, ByRef g As Graphics, ペン As Pen, Optional ブラシ As Brush = Nothing)
 
         ' The number of bumps per side comes from 宣言.丸め_偶数丸め of the length over 作図指定ピッチ. Each bump
-        ' is length / count wide: 100 with a count of 4 gives 25. A count of 0 divides by zero.
+        ' is length / count wide: 100 with a count of 4 gives 25. A count below 1 is raised to 1.
         Dim ひだり = マイレクト.Left
         Dim うえ = マイレクト.Top
         Dim みぎ = マイレクト.Right
@@ -1979,6 +1983,8 @@ Public Class 座標作図クラス
 
         Dim ヨコ偶数 As Integer = 宣言.丸め_偶数丸め(ヨコ長 / 作図指定ピッチ, 0)
         Dim タテ偶数 As Integer = 宣言.丸め_偶数丸め(タテ長 / 作図指定ピッチ, 0)
+        If ヨコ偶数 < 1 Then ヨコ偶数 = 1
+        If タテ偶数 < 1 Then タテ偶数 = 1
         Dim ヨコ数 = ヨコ偶数 - 1
         Dim タテ数 = タテ偶数 - 1
         Dim 実ヨコ数 As Single = ヨコ数 + 1
@@ -2023,6 +2029,8 @@ Public Class 座標作図クラス
                 End Select
                 Kopya = New Region(Pata)
                 g.FillRegion(ブラシ, Kopya)
+                Kopya.Dispose()
+                Pata.Dispose()
                 ToY += 横単位
             Next
             'した方向
@@ -2048,6 +2056,8 @@ Public Class 座標作図クラス
                 End Select
                 Kopya = New Region(Pata)
                 g.FillRegion(ブラシ, Kopya)
+                Kopya.Dispose()
+                Pata.Dispose()
                 ToY += 横単位
             Next
             'ひだり方向
@@ -2073,6 +2083,8 @@ Public Class 座標作図クラス
                 End Select
                 Kopya = New Region(Pata)
                 g.FillRegion(ブラシ, Kopya)
+                Kopya.Dispose()
+                Pata.Dispose()
                 FuY += 縦単位
             Next
             'みぎ方向
@@ -2098,6 +2110,8 @@ Public Class 座標作図クラス
                 End Select
                 Kopya = New Region(Pata)
                 g.FillRegion(ブラシ, Kopya)
+                Kopya.Dispose()
+                Pata.Dispose()
                 FuY += 縦単位
             Next
         End If
@@ -2306,6 +2320,7 @@ Public Class 座標作図クラス
         Dim sai = 引布袋.図形情報くん.文字情報上.採用でかレクト(起点)
         Dim 文_上 = 引布袋.文字列上プロパ
         Dim 文_下 = 引布袋.文字列下プロパ
+        Try
         Select Case 文_下
             ' When the lower text is a shape character, it is drawn at full size with the upper
             ' text at 60% over it. On the filled ■ and ●, the upper text is white.
@@ -2323,12 +2338,17 @@ Public Class 座標作図クラス
                         '丸数字のことで 特殊ケース 描画部で下に黒四角が重なって白に見えるので
                         Dim 丸数字_フォント = New Font(本フォント.FontFamily, CSng(本フォント.Size * 0.9))
                         g.DrawString(文_上, 丸数字_フォント, 文字ブラシ, sai, せんたー)
+                        丸数字_フォント.Dispose()
                         Exit Sub
                     Case Else
                         g.DrawString(文_上, 本フォント_再小, 文字ブラシ, sai, せんたー)
                         Exit Sub
                 End Select
         End Select
+        Finally
+            sio_フォント.Dispose()
+            本フォント_再小.Dispose()
+        End Try
 
     End Sub
 
@@ -2537,6 +2557,8 @@ Public Class 座標作図クラス
             g.DrawLine(まる型しろペン, 要素.起点, 要素.終点)
             g.DrawLine(ふといペン, 要素.起点, 要素.終点)
         Next
+        まる型しろペン.Dispose()
+        ふといペン.Dispose()
     End Sub
 
     ''' <summary>
@@ -2904,10 +2926,7 @@ Public Class 座標作図クラス
 
                 Case 宣言.布種.バ6ブロ
                     If .ぼ種 > 0 Then 工程_線描画_バ6ブロ(g, pen_prBb, burasu)
-                    If .ぼ種 < 100 Then
-
-                    End If
-                    工程_線描画_バ6ブロ(g, pen_primW, burasu)
+                    If .ぼ種 < 100 Then 工程_線描画_バ6ブロ(g, pen_primW, burasu)
                     Select Case 引布袋.枠線種
                         Case 宣言.種線アプリ選択.C細線, 宣言.種線アプリ選択.D中線, 宣言.種線アプリ選択.E太線, 宣言.種線アプリ選択.F極太 : 工程_線描画_各線休日点線(g, pen_primW, 印刷です)
                         Case 宣言.種線アプリ選択.B極細, 宣言.種線アプリ選択.H細い点線, 宣言.種線アプリ選択.I太い点線
@@ -3023,6 +3042,7 @@ Public Class 座標作図クラス
                     工程_線描画_図95びっくり(引布袋.オプション位置, g, pen_primW, burasu)
                     .文字情報上.文字描画_レクト指定(g, 起点終点レクト, 引親父, 文字ズーム, 印刷です, False)
             End Select
+            If .端部塗潰 = 宣言.種作図円塗.黒 Then enB.Dispose()
         End With
     End Sub
 
