@@ -115,7 +115,7 @@ Module 日時モジュール
             Return 日時リスト
         Else
             Dim 仮日数 As Integer = 日数_差分_マイナス無し(起算日, 終了日)
-            For 仮番号 As Integer = 0 To 仮日数 - 1 Step 1
+            For 仮番号 As Integer = 0 To 仮日数 Step 1
                 Dim 仮日時 As Date = 日時取得_増減日数(起算日, 仮番号)
                 日時リスト.Add(仮日時)
             Next
