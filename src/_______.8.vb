@@ -793,7 +793,7 @@ Public Class 工程要素クラス
             ElseIf s布袋.オプ要注意_前面に表示する Then
                 '' 前面
                 布袋リスト.RemoveAt(i)
-                表示前面リスト.Add(s布袋)
+                表示前面リスト.Insert(0, s布袋)
             End If
         Next
 
@@ -1255,14 +1255,17 @@ Public Class 工程要素クラス
                 Continue For
             End If
             Select Case 検証An
-                ' On the first day a column closes only if that day is a multiple of 分割数.
-                ' Otherwise 初期開始日 stays and a later day closes the column.
+                ' On the first day a column closes only if that day is a multiple of 分割数 or is
+                ' also the end day. Otherwise 初期開始日 stays and a later day closes the column.
                 Case 開始日
                     If 検証An Mod 分割数 = 0 Then
                         ずらし開始日 = 検証An
                         列要素追加(仮年, 仮月, 初期開始日, ずらし開始日, 引親父)
                         '' 初通り確定
                         初期開始日 = 検証An + 1
+                    ElseIf 検証An = 終了日 Then
+                        ずらし開始日 = 検証An
+                        列要素追加(仮年, 仮月, 初期開始日, ずらし開始日, 引親父)
                     End If
 
                 Case Else
@@ -1529,7 +1532,7 @@ Public Class 工程要素クラス
         For i = 0 To 布袋リスト.Count - 1
             Dim s布袋 As 布袋クラス = 布袋リスト(i)
             If s布袋.布袋ID = 引布袋.布袋ID Then
-                布袋リスト(i) = 布袋クローンコピーID付与(引布袋)
+                布袋リスト(i) = 深コピ(Of 布袋クラス)(引布袋)
                 Exit For
             End If
         Next
