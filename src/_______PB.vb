@@ -1701,7 +1701,6 @@ NEXTMOHOU2:
                 座標マウス丸め = 座標.取得セル座標_工程丸め(マウス点, 参親父)
         End Select
         Me.Refresh()
-        Dim ravi = Me.CreateGraphics
         Dim 作図 As 座標作図クラス = Nothing
         Dim pBun As 布種
         Select Case 取得中分類(引布袋.布種類)
@@ -1736,6 +1735,7 @@ NEXTMOHOU2:
                     Exit Sub
                 End If
         End Select
+        Dim ravi = Me.CreateGraphics
         作図.工程_線仮描画(ravi, マイペン_仮工程線)
 
         Call 点ハンドル描画(ravi, プラ丸め座標_起点)
@@ -2153,7 +2153,6 @@ NEXTMOHOU2:
                 座標マウス丸め = 座標.取得セル座標_工程丸め(マウス点, 参親父)
         End Select
         Me.Refresh()
-        Dim ravi = Me.CreateGraphics
         Dim 作図 As 座標作図クラス = Nothing
         Dim pBun As 布種
         Select Case 取得中分類(引布袋.布種類)
@@ -2191,6 +2190,7 @@ NEXTMOHOU2:
                     Exit Sub
                 End If
         End Select
+        Dim ravi = Me.CreateGraphics
         作図.工程_線仮描画(ravi, マイペン_仮工程線)
         Call 点ハンドル描画(ravi, プラ丸め座標_起点)
         Call 点ハンドル描画(ravi, 座標マウス丸め)
@@ -2389,7 +2389,6 @@ NEXTMOHOU2:
         End Select
         Me.Refresh()
 
-        Dim ravi = Me.CreateGraphics
         Dim 作図 As 座標作図クラス = Nothing
         Dim pBun As 布種
         Select Case 取得中分類(引布袋.布種類)
@@ -2643,6 +2642,7 @@ NEXTMOHOU2:
         If プラどれ <> 種どのDGV.中下 Then Exit Sub
         Me.Refresh()
         Dim ravi = Me.CreateGraphics
+        Try
 
 
         Select Case パブ工程作図状態
@@ -2806,7 +2806,9 @@ NEXTMOHOU2:
                 Call 点ハンドル描画(ravi, 座標マウス丸め)
 
         End Select
-        ravi.Dispose()
+        Finally
+            ravi.Dispose()
+        End Try
     End Sub
 #End Region
 
