@@ -288,14 +288,13 @@ Public Class ダイアログ_出来高
                 MsgBox((idx + 1).ToString & "行目の入力値が数値ではありません")
                 Exit Sub
             End If
-            ' CInt rounds first, so the range test applies to the rounded number (100.4 passes).
-            ' The raw cell value is what gets stored below.
-            If CInt(DGV(1, idx).Value) > 100 Then
+            ' The range test applies to the raw cell value, which is what gets stored below.
+            If CDbl(DGV(1, idx).Value) > 100 Then
                 MsgBox((idx + 1).ToString & "行目の入力値が100を超えています")
                 Exit Sub
             End If
 
-            If CInt(DGV(1, idx).Value) < 0 Then
+            If CDbl(DGV(1, idx).Value) < 0 Then
                 MsgBox((idx + 1).ToString & "行目の入力値が0より小さいです")
                 Exit Sub
             End If
@@ -305,12 +304,12 @@ Public Class ダイアログ_出来高
                 MsgBox((idx + 1).ToString & "行目の入力値が数値ではありません")
                 Exit Sub
             End If
-            If CInt(DGV(2, idx).Value) > 100 Then
+            If CDbl(DGV(2, idx).Value) > 100 Then
                 MsgBox((idx + 1).ToString & "行目の入力値が100を超えています")
                 Exit Sub
             End If
 
-            If CInt(DGV(2, idx).Value) < 0 Then
+            If CDbl(DGV(2, idx).Value) < 0 Then
                 MsgBox((idx + 1).ToString & "行目の入力値が0より小さいです")
                 Exit Sub
             End If
