@@ -129,28 +129,28 @@ Public Class 色線文字設定クラス
     Public 基本線6端部円 As 種線アプリ選択
     Public 基本バー形 As 布種
     Public Sub 初期化ノンシリアライズ()
-        If IsNothing(点線設定D罫線用黒) Then
+        If 点線設定D罫線用黒 = 0 Then
             点線設定D罫線用黒 = 2
         End If
-        If IsNothing(点線設定D罫線用白) Then
+        If 点線設定D罫線用白 = 0 Then
             点線設定D罫線用白 = 2
         End If
-        If IsNothing(ドット2) Then
+        If ドット2 = 0 Then
             ドット2 = 0.7
         End If
-        If IsNothing(ドット3) Then
+        If ドット3 = 0 Then
             ドット3 = 0.9
         End If
-        If IsNothing(ドット4) Then
+        If ドット4 = 0 Then
             ドット4 = 1.1
         End If
-        If IsNothing(ピッチ2) Then
+        If ピッチ2 = 0 Then
             ピッチ2 = 40
         End If
-        If IsNothing(ピッチ3) Then
+        If ピッチ3 = 0 Then
             ピッチ3 = 17
         End If
-        If IsNothing(ピッチ4) Then
+        If ピッチ4 = 0 Then
             ピッチ4 = 9
         End If
         If IsNothing(日曜文字黒くする) Then
@@ -571,6 +571,8 @@ Public Class 色線文字設定クラス
                 Return フォントサイズ_Eセル右
             Case 種フォント分類用.F上メイン
                 Return フォントサイズ_F工程線
+            Case 種フォント分類用.G左上右上
+                Return フォントサイズ_G左上右上
             Case 種フォント分類用.H図形
                 Return フォントサイズ_H図形
             Case Else
@@ -711,6 +713,8 @@ Public Class 色線文字設定クラス
                 引フォントサイズ = フォントサイズ_Eセル右
             Case 種フォント分類用.F上メイン
                 引フォントサイズ = フォントサイズ_F工程線
+            Case 種フォント分類用.G左上右上
+                引フォントサイズ = フォントサイズ_G左上右上
             Case 種フォント分類用.H図形
                 引フォントサイズ = フォントサイズ_H図形
             Case 種フォント分類用.Iセル中
@@ -756,7 +760,7 @@ Public Class 色線文字設定クラス
             Case Else
                 Exit Sub
         End Select
-        Dim ブラシ As New SolidBrush(ハッチ色)
+        Using ブラシ As New SolidBrush(ハッチ色)
         ' Only hatch numbers 2, 3 and 4 draw dots. Any other number, such as the 1 set by ゼロ設定する,
         ' fills the whole cell in the hatch colour.
         Select Case ハッチ番号
@@ -809,6 +813,7 @@ Public Class 色線文字設定クラス
             Loop
             点Y = 点Y + ハーフ点
         Loop
+        End Using
     End Sub
     ''' <summary>
     ''' Print keeps the header white, where 取得曜日ブラシ uses the header background brush. The returned
