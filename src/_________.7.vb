@@ -192,7 +192,9 @@ Public Sub アイコン描画(ByRef canvas As Bitmap, 引親父 As 親父クラ�
     ' The icon shows the size percentage, drawn at zoom 1.
     Dim 表示文字列 = "フォント" & 倍率 & "%"
 
-    g.FillRectangle(New SolidBrush(Color.White), レクト)
+    Using 白ブラシ As New SolidBrush(Color.White)
+        g.FillRectangle(白ブラシ, レクト)
+    End Using
 
     g.DrawString(表示文字列, フォント, b, レクト, sf)
 
@@ -514,10 +516,19 @@ Public Sub 文字描画_レクト内縮小(ByRef g As Graphics, レクト As Rec
 
     'フォントサイズを小さくして収まるサイズを探る
     Dim わっかーサイズ As SizeF = レクト.Size
+    Dim 元フォント As Font = f
+    Dim taS As String
+    If タテ書き Then
+        taS = StrConv(文字列, VbStrConv.Wide)
+    Else
+        taS = 特定文字置換(文字列)
+    End If
+    ' A box under 2 units can never hold the measured size plus 2, so the size is kept.
+    If レクト.Width < 2 OrElse レクト.Height < 2 Then ぎり = True
     ' Each pass cuts the size by 5% until the measured size plus 2 fits both the width and the
     ' height. Example: 10 becomes 9.5, then 9.025.
     While ぎり = False
-        わっかーサイズ = g.MeasureString(文字列, f, New Point(0, 0), sf).ToSize() + New Size(2, 2)
+        わっかーサイズ = g.MeasureString(taS, f, New Point(0, 0), sf).ToSize() + New Size(2, 2)
 
 
         If わっかーサイズ.Width > レクト.Width OrElse わっかーサイズ.Height > レクト.Height Then
@@ -533,20 +544,15 @@ Public Sub 文字描画_レクト内縮小(ByRef g As Graphics, レクト As Rec
 
 
             ' The rebuilt font takes only the family name and size from the original font.
+            If f IsNot 元フォント Then f.Dispose()
             f = New Font(仮, あらたなフォントサイズ)
         Else
             ぎり = True
         End If
     End While
 
-    Dim taS As String
-    If タテ書き Then
-        taS = StrConv(文字列, VbStrConv.Wide)
-    Else
-        taS = 特定文字置換(文字列)
-    End If
-
     g.DrawString(taS, f, b, レクト, sf)
+    If f IsNot 元フォント Then f.Dispose()
 
 
 End Sub
@@ -566,6 +572,9 @@ Public Sub 文字描画_ストレッチ(ByRef g As Graphics, レクト As Rectan
 
     Dim ぎり = False
     Dim 逆ぎり = False
+    Dim 元フォント As Font = f
+    ' A box under 2 units can never hold the measured size plus 2, so the size is kept.
+    If レクト.Width < 2 OrElse レクト.Height < 2 Then ぎり = True
 
 
     'フォントサイズを小さくして収まるサイズを探る
@@ -586,6 +595,7 @@ Public Sub 文字描画_ストレッチ(ByRef g As Graphics, レクト As Rectan
             If わっかーサイズ.Width > レクト.Width OrElse わっかーサイズ.Height > レクト.Height Then
                 ぎり = False
                 あらたなフォントサイズ *= 0.95
+                If f IsNot 元フォント Then f.Dispose()
                 f = New Font(仮, あらたなフォントサイズ)
             Else
                 ぎり = True
@@ -603,10 +613,12 @@ Public Sub 文字描画_ストレッチ(ByRef g As Graphics, レクト As Rectan
             If わっかーサイズ.Width > レクト.Width OrElse わっかーサイズ.Height > レクト.Height Then
                 逆ぎり = True
                 あらたなフォントサイズ *= 0.95
+                If f IsNot 元フォント Then f.Dispose()
                 f = New Font(仮, あらたなフォントサイズ)
             Else
                 逆ぎり = False
                 あらたなフォントサイズ *= 1.05
+                If f IsNot 元フォント Then f.Dispose()
                 f = New Font(仮, あらたなフォントサイズ)
 
             End If
@@ -615,5 +627,6 @@ Public Sub 文字描画_ストレッチ(ByRef g As Graphics, レクト As Rectan
 
 
     g.DrawString(つっちーず, f, b, レクト, sf)
+    If f IsNot 元フォント Then f.Dispose()
 End Sub
 End Class
