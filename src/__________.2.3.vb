@@ -2,7 +2,7 @@ Imports VELLEVIK.宣言
 
 ''' <summary>
 ''' Binary-serialized. A field marked OptionalField may be absent in older files, and then it keeps
-''' the type default, not the initializer shown here.
+''' the type default, not the initializer shown here, unless it is set before deserializing.
 ''' </summary>
 <Serializable>
 Public Class ポプリ動作設定クラス
@@ -115,11 +115,15 @@ Public Class ポプリ動作設定クラス
         初期化ノンシリアライズ()
     End Sub
 
+    <Runtime.Serialization.OnDeserializing>
+    Private Sub OnDeserializingMethod(context As Runtime.Serialization.StreamingContext)
+        オプ要注意_点線波線にする = 1
+    End Sub
+
 
     ''' <summary>
     ''' Trims and ignores empty input. A matching entry is moved to the front; otherwise the text is
-    ''' inserted at the front and one entry is dropped, so the count stays 30. Needs at least 29
-    ''' entries beforehand or RemoveAt throws; New provides 30.
+    ''' inserted at the front and the last entry is dropped, so the count stays 30. New provides 30.
     ''' </summary>
     Public Sub 文字履歴追加(ByVal 文字列 As String)
         文字列 = 文字列.Trim()
@@ -132,7 +136,7 @@ Public Class ポプリ動作設定クラス
                 End If
             Next
             文字リスト履歴.Insert(0, 文字列)
-            文字リスト履歴.RemoveAt(29)
+            文字リスト履歴.RemoveAt(文字リスト履歴.Count - 1)
         End If
     End Sub
 
