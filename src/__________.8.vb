@@ -93,6 +93,7 @@ Public Class ダイアログ_休日設定
         ' closes.
         Dim ダコレ As New ダイアログ_カレンダー(参親父, False)
         ダコレ.ShowDialog()
+        ダコレ.Dispose()
         画面更新()
 
     End Sub
@@ -177,6 +178,7 @@ Public Class ダイアログ_休日設定
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim ダコレ As New ダイアログ_カレンダー(参親父, True)
         ダコレ.ShowDialog()
+        ダコレ.Dispose()
         画面更新()
 
     End Sub
