@@ -61,9 +61,11 @@ Public Class ダイアログ_作図設定
         仮アプリ.オプ要注意_影幅M = N影幅.Value
         仮アプリ.作図曲げ半径M = Nネット曲げ半径.Value
         仮アプリ.作図傾斜幅M = Nネット傾斜幅.Value
-        ' If the bend radius exceeds the slope width, the slope width is raised to just past it.
+        ' If the bend radius exceeds the slope width, the slope width is raised to just past it,
+        ' but never above the slope width control's Maximum.
         ' For example, a radius of 3.0 with a width of 2.0 is stored as a width of 3.1.
         If 仮アプリ.作図曲げ半径M > 仮アプリ.作図傾斜幅M Then 仮アプリ.作図傾斜幅M = 仮アプリ.作図曲げ半径M + 0.1
+        If 仮アプリ.作図傾斜幅M > Nネット傾斜幅.Maximum Then 仮アプリ.作図傾斜幅M = Nネット傾斜幅.Maximum
         仮アプリ.作図端部円半径M = N端部円サイズ.Value
         仮アプリ.作図端部矢印倍率 = N端部矢印サイズ.Value
         ' When several are checked, the last match wins.
