@@ -71,6 +71,7 @@ Public Class ダイアログ_文字リスト
             画面更新()
 
         End If
+        仮ダイアログ.Dispose()
 
     End Sub
 
