@@ -252,6 +252,7 @@ Public Class 文字シンプルダイアログ
     Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
         Dim ダイアログ As New ダイアログ_よく使う文字(参親父)
         ダイアログ.ShowDialog()
+        ダイアログ.Dispose()
         画面更新()
     End Sub
 
