@@ -110,6 +110,7 @@ Public Class ダイアログ_曜日の背景色
             画面更新      ''画面にカスタム色を表示
 
         End If
+        ダイアログ_中_属性.Dispose()
 
     End Sub
 
@@ -123,6 +124,7 @@ Public Class ダイアログ_曜日の背景色
             画面更新      ''画面にカスタム色を表示
 
         End If
+        ダイアログ_中_属性.Dispose()
 
     End Sub
 
@@ -136,6 +138,7 @@ Public Class ダイアログ_曜日の背景色
             画面更新      ''画面にカスタム色を表示
 
         End If
+        ダイアログ_中_属性.Dispose()
 
     End Sub
 
@@ -148,6 +151,7 @@ Public Class ダイアログ_曜日の背景色
             画面更新      ''画面にカスタム色を表示
 
         End If
+        ダイアログ_中_属性.Dispose()
     End Sub
 
     Private Sub Button6_Click_1(sender As Object, e As EventArgs) Handles Button6.Click
