@@ -41,5 +41,6 @@ Public Class ダイアログフォントサイズ
     End Sub
     Sub セットフォントサイズ(引フォントサイズ As Single)
         標準フォントサイズ = 引フォントサイズ
+        画面更新()
     End Sub
 End Class
