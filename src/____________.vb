@@ -4,6 +4,7 @@ Public Class ダイアログ_全体伸縮処理
     Public 参照布袋達 As 布袋たちクラス
     Public 仮布袋達 As 布袋たちクラス
     Public 参親父 As 親父クラス
+    Private 計算拒否 As Boolean = False
     Public Sub New(ByRef 引布袋達 As 布袋たちクラス, ByRef 引親父 As 親父クラス)
         InitializeComponent()
         参照布袋達 = 引布袋達
@@ -41,6 +42,7 @@ Public Class ダイアログ_全体伸縮処理
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         コマンド計算実行()
+        If 計算拒否 Then Exit Sub
         ' The result is recomputed from the current inputs before asking, so pressing 計算 first is
         ' not required. 変更しました stays False on No or Cancel.
         If MsgBox("エラーストップを含めて、期待した結果とならない可能性があります" & vbCrLf & "必ずファイルを保存してから実行してください。" & vbCrLf & vbCrLf & "このまま処理を実行してもよろしいですか", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -92,13 +94,14 @@ Public Class ダイアログ_全体伸縮処理
         ' refused, and an end date before the start gives a negative value and is also refused.
         If オーエードゥブイ差 < 2 Then
             MsgBox("指定期間が短かすぎます。")
+            計算拒否 = True
             Exit Sub
         End If
         仮布袋達 = 拡張.深コピ(Of 布袋たちクラス)(参照布袋達)
         仮布袋達.セット前後日付(開始日オーエードゥブイ, 終了日オーエードゥブイ, 参親父, 丸め精度, 丸め種類)
     End Sub
     Public Sub コマンド計算実行()
-
+        計算拒否 = False
         Select Case 処理番号
             Case 1, 2
                 コマンド計算実行_移動()
