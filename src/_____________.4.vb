@@ -17,7 +17,7 @@ Public Class ダイアログフォントスタイル
 
     Private Sub BOKボタン_Click(sender As Object, e As EventArgs) Handles BOKボタン.Click
         ' The first checked button wins, in this order. Eストレッチ sits outside the group box, so
-        ' picking another style does not clear it.
+        ' スタイル_CheckedChanged keeps it and the grouped styles from being checked together.
         Select Case True
             Case RスタイルAはみだし.Checked
                 決定スタイル = 宣言.種文字スタイル.Aはみだし
@@ -41,6 +41,21 @@ Public Class ダイアログフォントスタイル
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Me.Close()
+    End Sub
+
+    Private Sub スタイル_CheckedChanged(sender As Object, e As EventArgs) Handles RスタイルAはみだし.CheckedChanged, RスタイルB縮小.CheckedChanged, RスタイルC下にはみだし.CheckedChanged, RスタイルD枠内.CheckedChanged, RスタイルEストレッチ.CheckedChanged, RスタイルG縦.CheckedChanged, RadioButton1.CheckedChanged
+        If sender Is RスタイルEストレッチ Then
+            If RスタイルEストレッチ.Checked Then
+                RスタイルAはみだし.Checked = False
+                RスタイルB縮小.Checked = False
+                RスタイルC下にはみだし.Checked = False
+                RスタイルD枠内.Checked = False
+                RスタイルG縦.Checked = False
+                RadioButton1.Checked = False
+            End If
+        ElseIf RスタイルAはみだし.Checked OrElse RスタイルB縮小.Checked OrElse RスタイルC下にはみだし.Checked OrElse RスタイルD枠内.Checked OrElse RスタイルG縦.Checked OrElse RadioButton1.Checked Then
+            RスタイルEストレッチ.Checked = False
+        End If
     End Sub
 
     Friend Sub セットスタイル(指定スタイル As 宣言.種文字スタイル)
