@@ -169,6 +169,7 @@ Public Class セルテキストボックスクラス
             ' Layout width 1000 wraps longer text. The control widens by 20 padding in single-line
             ' mode only.
             Dim vv = g.MeasureString(TB1.Text, フォント, 1000, SF作成_フォーマティッドテキスト)
+            g.Dispose()
             If vv.Width > Me.Width Then : Me.Width = vv.Width + 20 : RaiseEvent イベント画面内に戻す(Me)
             End If
         End If
