@@ -115,7 +115,10 @@ Public Class ダイアログプロパティ_罫線
 
 
         g.Dispose()
+        ペン.Dispose()
+        Dim 旧画像 As Image = PB1.Image
         PB1.Image = bmp
+        If 旧画像 IsNot Nothing Then 旧画像.Dispose()
 
     End Sub
     ''' <summary>
@@ -201,8 +204,9 @@ Public Class ダイアログプロパティ_罫線
 
     End Sub
     ''' <summary>
-    ''' Each call overwrites the chosen edge in 罫線くん with the current line style, so pressing the
-    ''' same edge again does not clear it. While the style is still Z規定値, nothing is stored.
+    ''' Each call overwrites the chosen edge in 罫線くん with the current line style, or with Aなし (line
+    ''' removed) when 有無指定 is 0, so pressing the same edge again does not clear it. While the style is still
+    ''' Z規定値, nothing is stored.
     ''' </summary>
     Public Sub 罫線ボタン切り替え(罫線位置 As 宣言.種罫線位置, Optional 有無指定 As Integer = -1)
         If パブ線種 = 宣言.種線アプリ選択.Z規定値 Then
@@ -211,19 +215,22 @@ Public Class ダイアログプロパティ_罫線
         End If
 
 
+        Dim 値 As 宣言.種線アプリ選択 = パブ線種
+        If 有無指定 = 0 Then 値 = 宣言.種線アプリ選択.Aなし
+
         Select Case 罫線位置
             Case 宣言.種罫線位置.上
-                罫線くん.上 = パブ線種
+                罫線くん.上 = 値
             Case 宣言.種罫線位置.下
-                罫線くん.下 = パブ線種
+                罫線くん.下 = 値
             Case 宣言.種罫線位置.左
-                罫線くん.左 = パブ線種
+                罫線くん.左 = 値
             Case 宣言.種罫線位置.右
-                罫線くん.右 = パブ線種
+                罫線くん.右 = 値
             Case 宣言.種罫線位置.タ
-                罫線くん.タ = パブ線種
+                罫線くん.タ = 値
             Case 宣言.種罫線位置.ヨ
-                罫線くん.ヨ = パブ線種
+                罫線くん.ヨ = 値
 
         End Select
     End Sub
@@ -366,7 +373,9 @@ Public Class ダイアログプロパティ_罫線
         End Select
 
         g.Dispose()
+        Dim 旧画像 As Image = ボックス.Image
         ボックス.Image = bmp
+        If 旧画像 IsNot Nothing Then 旧画像.Dispose()
 
     End Sub
     Public Sub 線を引く左上(基準位置 As Point, p As Pen, ByRef g As Graphics)
