@@ -27,10 +27,13 @@ Public Class タイトル画像登録ダイアログ
         If IsNothing(新規画像) Then
             If Not IsNothing(現在画像) Then
                 PB1.Image = 現在画像
+            Else
+                PB1.Image = Nothing
             End If
         Else
             ' Stretching always starts again from 新規画像, which is never overwritten, so turning the
             ' option off brings back the unstretched picture.
+            Dim 旧ストレッチ画像 As Image = ストレッチ画像
             Select Case ストレッチする
                 Case True
                     ストレッチ画像 = 標準.取得指定サイズのストレッチ画像(新規画像, プラタイトルサイズ)
@@ -38,6 +41,9 @@ Public Class タイトル画像登録ダイアログ
                     ストレッチ画像 = 新規画像
             End Select
             PB1.Image = ストレッチ画像
+            If Not IsNothing(旧ストレッチ画像) AndAlso 旧ストレッチ画像 IsNot ストレッチ画像 AndAlso 旧ストレッチ画像 IsNot 新規画像 Then
+                旧ストレッチ画像.Dispose()
+            End If
         End If
 
         Select Case ストレッチする
@@ -104,8 +110,12 @@ Public Class タイトル画像登録ダイアログ
         If 標準.判定_ファイルは存在します(F) = True Then
             ' Image.FromFile keeps the file locked for as long as the image is alive.
             Try
+                Dim 旧新規画像 As Image = 新規画像
                 新規画像 = Image.FromFile(F)
                 Call 画面更新()
+                If Not IsNothing(旧新規画像) Then
+                    旧新規画像.Dispose()
+                End If
             Catch ex As Exception
                 MsgBox("画像の読込に失敗しました")
             End Try
