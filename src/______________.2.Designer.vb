@@ -947,7 +947,7 @@ Partial Class ダイアログ_既定線の印刷太さ
         '
         'N透過度
         '
-        Me.N透過度.Increment = New Decimal(New Integer() {25, 0, 0, 131072})
+        Me.N透過度.Increment = New Decimal(New Integer() {1, 0, 0, 0})
         Me.N透過度.Location = New System.Drawing.Point(131, 188)
         Me.N透過度.Maximum = New Decimal(New Integer() {250, 0, 0, 0})
         Me.N透過度.Minimum = New Decimal(New Integer() {10, 0, 0, 0})
