@@ -123,8 +123,23 @@ Public Class ダイアログ_既定線の印刷太さ
         ' 画面更新 assigns every control's Value, which raises ValueChanged. Until Shown clears 起動前です,
         ' this stops that from writing half-loaded values back.
         If 起動前です = True Then Exit Sub
+        ' Marker widths and transparency are put back after the redraw, so only OK commits them.
+        Dim 元透過度 = 参親父.アプリ設定.帳票設定_ぼやり線の透過度
+        Dim 元幅1 = 参親父.アプリ設定.ぼ幅1
+        Dim 元幅2 = 参親父.アプリ設定.ぼ幅2
+        Dim 元幅3 = 参親父.アプリ設定.ぼ幅3
+        Dim 元幅4 = 参親父.アプリ設定.ぼ幅4
+        Dim 元幅100 = 参親父.アプリ設定.ぼ幅100
+        Dim 元幅200 = 参親父.アプリ設定.ぼ幅200
         設定仮更新()
         画面更新()
+        参親父.アプリ設定.帳票設定_ぼやり線の透過度 = 元透過度
+        参親父.アプリ設定.ぼ幅1 = 元幅1
+        参親父.アプリ設定.ぼ幅2 = 元幅2
+        参親父.アプリ設定.ぼ幅3 = 元幅3
+        参親父.アプリ設定.ぼ幅4 = 元幅4
+        参親父.アプリ設定.ぼ幅100 = 元幅100
+        参親父.アプリ設定.ぼ幅200 = 元幅200
 
 
     End Sub
