@@ -210,6 +210,8 @@ Public Class 出来高曲線クラス
 
             初回 = False
         Next
+        ペンK.Dispose()
+        ペンS.Dispose()
 
         Dim ED列要素 As 列要素工程クラス
         Dim すくEnd As Single
