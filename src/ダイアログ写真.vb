@@ -96,9 +96,13 @@ Public Class ダイアログ写真
         End If
         If 標準.判定_ファイルは存在します(F) = True Then
             Try
+                Dim 旧新規画像 As Image = 新規画像
                 新規画像 = Image.FromFile(F)
                 新規ファイルパス = F
                 Call 画面更新()
+                If Not IsNothing(旧新規画像) Then
+                    旧新規画像.Dispose()
+                End If
             Catch ex As Exception
                 MsgBox("画像の読込に失敗しました")
             End Try
