@@ -203,6 +203,13 @@ Public Class セル編集Tests
             ダイアログに答えて実行(Sub() 画面.字ボ3色.PerformClick(), 色で(Color.Blue))
             Dim 書式 = 親.指定セル中(7, 3).文字書式
             Assert.Equal({"Serif", "150", "右下", "B自動縮小", "Blue"}, {書式.指定フォント名, 書式.倍率.ToString(), 書式.文字位置.ToString(), 書式.スタイル.ToString(), 書式.文字色.Name})
+            ' 縮小もストレッチも、幅が 2 に満たない枠で描き終わる
+            Using 絵 As New Bitmap(40, 40), g = Graphics.FromImage(絵)
+                For Each 型 In {宣言.種文字スタイル.B自動縮小, 宣言.種文字スタイル.Eストレッチ}
+                    書式.スタイル = 型
+                    Assert.True(Task.Run(Sub() 書式.文字描画_レクト指定(g, New RectangleF(0, 0, 1, 20), 親, 1, False)).Wait(10000))
+                Next
+            End Using
             選ぶ(画面, 左, 2, 3)
             ダイアログに答えて実行(Sub() 画面.字ボ3色.PerformClick(), 色で(Color.Blue))
             Assert.Equal(Color.Blue, 親.指定セル左(2, 3).文字書式.文字色)
@@ -219,6 +226,15 @@ Public Class セル編集Tests
     Public Sub 罫線の型と結合は左右のセルだけに付く()
         Using 画面 = メイン画面を作る()
             Dim 行 = 画面.プラ親父.工程要素くん.下行リスト
+            ' 罫線ダイアログの「全体なし」は選んだセルの罫線を消す
+            選ぶ(画面, 左, 1, 7, 2, 8)
+            画面.コマンドセル罫線指定形状(種罫線ボタン.B格子)
+            ダイアログに答えて実行(Sub() 画面.呼出コマンドセル罫線(), で押す(Of ダイアログプロパティ_罫線)(Sub(d)
+                                                                                  d.切替線種(宣言.種線アプリ選択.C細線)
+                                                                                  d.B全体なし.PerformClick()
+                                                                              End Sub, Function(d) d.Button1))
+            Assert.All({行(7).左セル要素リスト(1).上罫線, 行(8).左セル要素リスト(2).左罫線, 行(9).左セル要素リスト(1).上罫線, 行(7).左セル要素リスト(3).左罫線},
+                       Sub(線) Assert.Equal(宣言.種線アプリ選択.Aなし, 線))
             選ぶ(画面, 左, 1, 3, 2, 4)
             画面.コマンドセル罫線指定形状(種罫線ボタン.B格子)
             Assert.All({行(3).左セル要素リスト(1).上罫線, 行(3).左セル要素リスト(2).左罫線, 行(3).左セル要素リスト(3).左罫線, 行(4).左セル要素リスト(2).上罫線, 行(5).左セル要素リスト(1).上罫線},
@@ -238,6 +254,7 @@ Public Class セル編集Tests
             選ぶ(画面, 中, 10, 10, 13, 10)
             ダイアログに答えて実行(Sub() 画面.連続文字入力ToolStripMenuItem.PerformClick(), 入力で("5"), MsgBoxResult.No)
             Assert.Equal({"5", "6", "7", "8"}, 列.Select(Function(c) 文字(画面, 中, c, 10)))
+            Assert.Equal(4, 画面.プラ親父.工程要素くん.下行リスト(10).中セル文字リスト.Count)
             選ぶ(画面, 列見出し, 10, 0, 13, 0)
             画面.休日をやめるToolStripMenuItem.PerformClick()
             選ぶ(画面, 列見出し, 11, 0)
@@ -245,6 +262,7 @@ Public Class セル編集Tests
             選ぶ(画面, 中, 10, 10, 13, 10)
             ダイアログに答えて実行(Sub() 画面.連続文字入力ToolStripMenuItem.PerformClick(), 入力で("1"), MsgBoxResult.Yes)
             Assert.Equal({"1", "", "2", "3"}, 列.Select(Function(c) 文字(画面, 中, c, 10)))
+            Assert.Equal(3, 画面.プラ親父.工程要素くん.下行リスト(10).中セル文字リスト.Count)
             Assert.Equal({"数値が範囲を超えています"}, ダイアログに答えて実行(Sub() 画面.コマンド連続数値挿入(), 入力で("1001")))
         End Using
     End Sub

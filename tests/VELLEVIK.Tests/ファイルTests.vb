@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' ファイル：名前を付けて保存・上書き保存・開く・最近使ったファイル・閉じる前の確認・作業環境の記憶・新規ウィザード・設定初期化。
-''' 各テストの後で、ホームの設定ファイル（既定帳票設定・作業環境 NONE015.HTH・最近使ったファイル・図形コピー）と警告間隔を元に戻す。
+''' 各テストの後で、ホームの設定ファイル（既定帳票設定・作業環境 NONE015・最近使ったファイル・図形コピー）と警告間隔を元に戻す。
 ''' </summary>
 Public Class ファイルTests
     Implements IDisposable
@@ -73,6 +73,12 @@ Public Class ファイルTests
             メッセージに答えて実行(Sub() 画面.TSB保存.PerformButtonClick())
             Assert.False(画面.プラ親父.編集されました)
             Assert.Equal(前の控え(0) + 1, 控え("上書時"))
+            ' セルを一つ選んでの Ctrl+S も上書き保存だけをし、そのセルの編集を始めない
+            GetType(_MForm).GetMethod("PB右下_PBマウスアップ", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(画面, {New 行列番号クラス(3, 4), New 行列番号クラス(3, 4), 宣言.種どのDGV.中下})
+            画面.プラ親父.編集されました = True
+            メッセージに答えて実行(Sub() GetType(_MForm).GetMethod("Form1_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(画面, {画面, New KeyEventArgs(Keys.S Or Keys.Control)}))
+            Assert.False(画面.プラ親父.編集されました)
+            Assert.False(共有メモリ.セル編集中です)
 
             画面.プラ親父.現在画像ID = 1
             メッセージに答えて実行(Sub() 画面.ボタン開く5履歴.DropDownItems(0).PerformClick())
@@ -125,10 +131,13 @@ Public Class ファイルTests
     ''' <summary>
     ''' 起動時の「スタートします」ダイアログ：最近使ったファイルの一覧をダブルクリックするとそのファイルを開く
     ''' </summary>
-    <Fact>
-    Public Sub スタートダイアログ_最近使ったファイルを開く()
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub スタートダイアログ_最近使ったファイルを開く(ほかにもある As Boolean)
         Dim パス As String = 工程表を置く("スタート.HTE", 777)
-        共有メモリ.最近使ったファイルパス追加(Path.Combine(フォルダ, "ほか.HTE"))
+        共有メモリ.最近使ったファイルリスト = New List(Of String)
+        If ほかにもある Then 共有メモリ.最近使ったファイルパス追加(Path.Combine(フォルダ, "ほか.HTE"))
         共有メモリ.最近使ったファイルパス追加(パス)
         Using 画面 = メイン画面を作る()
             Dim 開いた As New List(Of String)
@@ -155,25 +164,29 @@ Public Class ファイルTests
     End Sub
 
     ''' <summary>
-    ''' 編集後に 終了：はい→上書き保存して閉じる、いいえ→保存せず閉じる、キャンセル→閉じない。どの答えでも作業環境は書き出す
+    ''' 編集後に 終了：はい→上書き保存して閉じる（保存できなければ閉じない）、いいえ→保存せず閉じる、キャンセル→閉じない。
+    ''' どの答えでも作業環境は書き出す
     ''' </summary>
     <Theory>
     <InlineData(MsgBoxResult.Yes, True, True)>
+    <InlineData(MsgBoxResult.Yes, False, False, True)>
     <InlineData(MsgBoxResult.No, False, True)>
     <InlineData(MsgBoxResult.Cancel, False, False)>
-    Public Sub 終了_変更の保存確認(答え As MsgBoxResult, 保存される As Boolean, 閉じる As Boolean)
+    Public Sub 終了_変更の保存確認(答え As MsgBoxResult, 保存される As Boolean, 閉じる As Boolean, Optional フォルダが塞ぐ As Boolean = False)
         Using 画面 = メイン画面を作る()
             Dim 手 = 画面.Handle
             画面.プラ親父.現在フォルダフルパス = フォルダ & "\"
             画面.プラ親父.現在ファイル名 = "閉じる.HTE"
             画面.プラ親父.ポプリ設定.バックアップする_出力時 = False
             画面.プラ親父.編集されました = True
+            If フォルダが塞ぐ Then Directory.CreateDirectory(Path.Combine(フォルダ, "閉じる.HTE"))
             Dim 環境 As String = 宣言.パス_ファイル_自動保存ファイルパス_ポプリ設定()
             File.Delete(環境)
             Dim 文 = メッセージに答えて実行(Sub() 画面.終了ToolStripMenuItem.PerformClick(), Function(s) If(s.Contains("変更を保存"), 答え, MsgBoxResult.Ok))
             Assert.Contains("データの変更を保存しますか?", 文)
             Assert.Equal(保存される, File.Exists(Path.Combine(フォルダ, "閉じる.HTE")))
             Assert.Equal(閉じる, 画面.IsDisposed)
+            Assert.Equal(Not 保存される, 画面.プラ親父.編集されました)
             Assert.True(File.Exists(環境))
         End Using
     End Sub

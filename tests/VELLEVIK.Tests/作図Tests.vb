@@ -136,6 +136,20 @@ Public Class 作図Tests
             Assert.Equal(布種.図15記号, 布袋達(画面).Last().布種類)
             Assert.Equal(記号, 布袋達(画面).Last().文字列上プロパ)
 
+            ' 細いびっくりマークも描け、前面に出る図形（ふきだし）は画面更新のたびに並びを変えない
+            Dim 親父 = 画面.プラ親父
+            Dim 作る = Function(種 As 布種, 起点 As PointF, 終点 As PointF) 親父.工程要素くん.新布袋ID付与済(New 座標作図クラス(種, 起点, 終点, 起点.Y, 親父, True, 共有メモリ.ズームイチ, False), 親父)
+            Using 絵 As New Bitmap(300, 300), g = Graphics.FromImage(絵)
+                作る(布種.図95びっくり, New PointF(100, 100), New PointF(104, 160)).画面描画(g, 親父, 1)
+            End Using
+            Dim 一 = 作る(布種.図91ふきだし, New PointF(100, 400), New PointF(200, 450)), 二 = 作る(布種.図91ふきだし, New PointF(300, 400), New PointF(400, 450))
+            親父.工程要素くん.布袋追加(一)
+            親父.工程要素くん.布袋追加(二)
+            For i = 1 To 2
+                画面.画面更新_全て()
+                Assert.Equal({一, 二}, 布袋達(画面).Skip(布袋達(画面).Count - 2))
+            Next
+
             Dim ポプリ = 画面.プラ親父.ポプリ設定
             Dim 日割 = ポプリ.日分割数_工程, 連続 = ポプリ.連続入力する
             GetType(_MForm).GetMethod("日割ボタン_MouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(画面, {Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
