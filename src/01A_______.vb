@@ -1244,33 +1244,33 @@ Module 標準
         ' ファイルを開くコモンダイアログを表示する
         Using ofd As OpenFileDialog = New OpenFileDialog()
 
-        ofd.FileName = ""
-        If IO.Directory.Exists(初期フォルダ) Then
-            ofd.InitialDirectory = 初期フォルダ
-        Else
-            ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        End If
-
-        ofd.Filter = "JPGファイル(*.jpg;*.jpeg)|*.jpg;*.jpeg|すべてのファイル(*.*)|*.*"
-        ofd.FilterIndex = 1
-        ofd.Title = コメント
-        ' RestoreDirectory puts the process's current directory back after the dialog.
-        ofd.RestoreDirectory = True
-
-
-        If ofd.ShowDialog() = DialogResult.OK Then
-            ' The folder of the chosen file is returned with a trailing backslash; Cancel gives
-            ' "".
-            Dim fpath As String = IO.Directory.GetParent(ofd.FileName).ToString
-
-            If fpath.EndsWith("\") Then
+            ofd.FileName = ""
+            If IO.Directory.Exists(初期フォルダ) Then
+                ofd.InitialDirectory = 初期フォルダ
             Else
-                fpath &= "\"
+                ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             End If
-            Return fpath
 
-        End If
-        Return ""
+            ofd.Filter = "JPGファイル(*.jpg;*.jpeg)|*.jpg;*.jpeg|すべてのファイル(*.*)|*.*"
+            ofd.FilterIndex = 1
+            ofd.Title = コメント
+            ' RestoreDirectory puts the process's current directory back after the dialog.
+            ofd.RestoreDirectory = True
+
+
+            If ofd.ShowDialog() = DialogResult.OK Then
+                ' The folder of the chosen file is returned with a trailing backslash; Cancel gives
+                ' "".
+                Dim fpath As String = IO.Directory.GetParent(ofd.FileName).ToString
+
+                If fpath.EndsWith("\") Then
+                Else
+                    fpath &= "\"
+                End If
+                Return fpath
+
+            End If
+            Return ""
         End Using
 
     End Function
@@ -1281,23 +1281,23 @@ Module 標準
         ' ファイルを開くコモンダイアログを表示する
         Using ofd As OpenFileDialog = New OpenFileDialog()
 
-        ofd.FileName = ""
-        If IO.Directory.Exists(初期フォルダ) Then
-            ofd.InitialDirectory = 初期フォルダ
-        Else
-            ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        End If
+            ofd.FileName = ""
+            If IO.Directory.Exists(初期フォルダ) Then
+                ofd.InitialDirectory = 初期フォルダ
+            Else
+                ofd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+            End If
 
-        ofd.Filter = "JPGファイル(*.jpg;*.jpeg)|*.jpg;*.jpeg|すべてのファイル(*.*)|*.*"
-        ofd.FilterIndex = 1
-        ofd.Title = コメント
-        ofd.RestoreDirectory = True
+            ofd.Filter = "JPGファイル(*.jpg;*.jpeg)|*.jpg;*.jpeg|すべてのファイル(*.*)|*.*"
+            ofd.FilterIndex = 1
+            ofd.Title = コメント
+            ofd.RestoreDirectory = True
 
 
-        If ofd.ShowDialog() = DialogResult.OK Then
-            Return ofd.FileName
-        End If
-        Return ""
+            If ofd.ShowDialog() = DialogResult.OK Then
+                Return ofd.FileName
+            End If
+            Return ""
         End Using
 
     End Function
@@ -1720,8 +1720,8 @@ Module 標準
             Dim fmt As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
             ' FileMode.Create overwrites. Any failure shows one generic message and returns False.
             Using f As New IO.FileStream(保存先ファイルフルパス, System.IO.FileMode.Create)
-            fmt.Serialize(f, オブジェクト)
-            f.Close()
+                fmt.Serialize(f, オブジェクト)
+                f.Close()
             End Using
             Return True
         Catch ex As Exception

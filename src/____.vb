@@ -568,12 +568,12 @@ DialogResult.OK Then
                 path,
                 System.IO.FileMode.Create,
                 System.IO.FileAccess.Write)
-            'シリアル化　バイナリデータに変換
-            Dim bf As System.Runtime.Serialization.IFormatter =
-                New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-            bf.Serialize(f, obj)
-            'ファイルを閉じる
-            f.Close()
+                'シリアル化　バイナリデータに変換
+                Dim bf As System.Runtime.Serialization.IFormatter =
+                    New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                bf.Serialize(f, obj)
+                'ファイルを閉じる
+                f.Close()
             End Using
             Return True
         Catch ex As Exception

@@ -42,7 +42,6 @@ Imports System.Runtime.Serialization
         本番ペン.Dispose()
     End Sub
     Public Sub 描画処理(ByRef g As Graphics, ByVal 引親父 As 親父クラス, ペン As Pen, 印刷です As Boolean)
-        Using gpath As New System.Drawing.Drawing2D.GraphicsPath
         Dim 本日 As Date = 進捗線基準日
         If IsNothing(本日) Then Exit Sub
         Dim X As Single = 引親父.座標左取得_デート(本日, 印刷です)
@@ -111,6 +110,5 @@ Imports System.Runtime.Serialization
             End If
             直前の点 = 点2
         Next i
-        End Using
     End Sub
 End Class

@@ -44,22 +44,22 @@ Module 画像処理関係
                 ' Image.FromStream needs the stream open while the image is used, so all drawing
                 ' stays inside the Using block.
                 Using Gazo As Image = Image.FromStream(FS, False, False)
-                Dim 原幅 As Integer = Gazo.Width
-                Dim 原高 As Integer = Gazo.Height
-                ' The longer side gets 長辺 and the other keeps the ratio, e.g. 3000x4000 with 800
-                ' gives 600x800. A square takes the width branch.
-                If 原幅 < 原高 Then
-                    高さ = 長辺
-                    幅 = 原幅 * 高さ / 原高
-                Else
-                    幅 = 長辺
-                    高さ = 原高 * 幅 / 原幅
-                End If
-                Dim swn As New RectangleF(0, 0, 幅, 高さ)
-                Dim DestinationBitmap As New Bitmap(CInt(swn.Width), CInt(swn.Height))
-                Using graph As Graphics = Graphics.FromImage(DestinationBitmap)
-                    graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
-                    graph.DrawImage(Gazo, swn)
+                    Dim 原幅 As Integer = Gazo.Width
+                    Dim 原高 As Integer = Gazo.Height
+                    ' The longer side gets 長辺 and the other keeps the ratio, e.g. 3000x4000 with 800
+                    ' gives 600x800. A square takes the width branch.
+                    If 原幅 < 原高 Then
+                        高さ = 長辺
+                        幅 = 原幅 * 高さ / 原高
+                    Else
+                        幅 = 長辺
+                        高さ = 原高 * 幅 / 原幅
+                    End If
+                    Dim swn As New RectangleF(0, 0, 幅, 高さ)
+                    Dim DestinationBitmap As New Bitmap(CInt(swn.Width), CInt(swn.Height))
+                    Using graph As Graphics = Graphics.FromImage(DestinationBitmap)
+                        graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+                        graph.DrawImage(Gazo, swn)
                 End Using
                 Return DestinationBitmap
                 End Using

@@ -2321,30 +2321,30 @@ Public Class 座標作図クラス
         Dim 文_上 = 引布袋.文字列上プロパ
         Dim 文_下 = 引布袋.文字列下プロパ
         Try
-        Select Case 文_下
-            ' When the lower text is a shape character, it is drawn at full size with the upper
-            ' text at 60% over it. On the filled ■ and ●, the upper text is white.
-            Case "■", "□", "●", "○"
-                g.DrawString(文_下, 本フォント_再小, 文字ブラシ, sai, せんたー)
-                Dim ぶ As Brush
-                Select Case 引布袋.文字列下プロパ
-                    Case "■", "●" : ぶ = オーナー描画.マイブラシ_白
-                    Case Else : ぶ = 文字ブラシ
-                End Select
-                g.DrawString(文_上, sio_フォント, ぶ, sai, せんたー)
-            Case Else
-                Select Case 文_上
-                    Case "①", "②", "③", "④", "⑤", "⑥", "⑦", "⑧", "⑨", "⑩", "⑪", "⑫", "⑬", "⑭", "⑮", "⑯", "⑰", "⑱", "⑲", "⑳"
-                        '丸数字のことで 特殊ケース 描画部で下に黒四角が重なって白に見えるので
-                        Dim 丸数字_フォント = New Font(本フォント.FontFamily, CSng(本フォント.Size * 0.9))
-                        g.DrawString(文_上, 丸数字_フォント, 文字ブラシ, sai, せんたー)
-                        丸数字_フォント.Dispose()
-                        Exit Sub
-                    Case Else
-                        g.DrawString(文_上, 本フォント_再小, 文字ブラシ, sai, せんたー)
-                        Exit Sub
-                End Select
-        End Select
+            Select Case 文_下
+                ' When the lower text is a shape character, it is drawn at full size with the upper
+                ' text at 60% over it. On the filled ■ and ●, the upper text is white.
+                Case "■", "□", "●", "○"
+                    g.DrawString(文_下, 本フォント_再小, 文字ブラシ, sai, せんたー)
+                    Dim ぶ As Brush
+                    Select Case 引布袋.文字列下プロパ
+                        Case "■", "●" : ぶ = オーナー描画.マイブラシ_白
+                        Case Else : ぶ = 文字ブラシ
+                    End Select
+                    g.DrawString(文_上, sio_フォント, ぶ, sai, せんたー)
+                Case Else
+                    Select Case 文_上
+                        Case "①", "②", "③", "④", "⑤", "⑥", "⑦", "⑧", "⑨", "⑩", "⑪", "⑫", "⑬", "⑭", "⑮", "⑯", "⑰", "⑱", "⑲", "⑳"
+                            '丸数字のことで 特殊ケース 描画部で下に黒四角が重なって白に見えるので
+                            Dim 丸数字_フォント = New Font(本フォント.FontFamily, CSng(本フォント.Size * 0.9))
+                            g.DrawString(文_上, 丸数字_フォント, 文字ブラシ, sai, せんたー)
+                            丸数字_フォント.Dispose()
+                            Exit Sub
+                        Case Else
+                            g.DrawString(文_上, 本フォント_再小, 文字ブラシ, sai, せんたー)
+                            Exit Sub
+                    End Select
+            End Select
         Finally
             sio_フォント.Dispose()
             本フォント_再小.Dispose()

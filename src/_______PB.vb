@@ -2645,167 +2645,167 @@ NEXTMOHOU2:
         Try
 
 
-        Select Case パブ工程作図状態
-            ' Before the first click, only the snapped handle is shown. The date label is shown
-            ' for process snapping only.
-            Case 種モード工程作図状態.無指定
-                Select Case 編集モード
-                    Case 種モード編集モード.Jレクト図形モード
-                        座標マウス丸め = 座標.取得セル座標_図形丸め(e.Location, 参親父)
-                    Case Else
-                        座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
-                End Select
+            Select Case パブ工程作図状態
+                ' Before the first click, only the snapped handle is shown. The date label is shown
+                ' for process snapping only.
+                Case 種モード工程作図状態.無指定
+                    Select Case 編集モード
+                        Case 種モード編集モード.Jレクト図形モード
+                            座標マウス丸め = 座標.取得セル座標_図形丸め(e.Location, 参親父)
+                        Case Else
+                            座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
+                    End Select
 
-                点ハンドル描画(ravi, 座標マウス丸め)
+                    点ハンドル描画(ravi, 座標マウス丸め)
 
-                RaiseEvent イベント左下中上仮描画(座標マウス丸め)
+                    RaiseEvent イベント左下中上仮描画(座標マウス丸め)
 
-                Select Case 編集モード
-                    Case 種モード編集モード.Jレクト図形モード
-                    Case Else
-                        Dim 日時_表現_起点 = 取得日時_丸め(座標マウス丸め.X, 参親父)
-                        Dim 起点表現 As String = 日時_表現_起点.起点表現文字()
-                        Call 起点日時ハンドル描画(ravi, 座標マウス丸め, 起点表現)
-                End Select
+                    Select Case 編集モード
+                        Case 種モード編集モード.Jレクト図形モード
+                        Case Else
+                            Dim 日時_表現_起点 = 取得日時_丸め(座標マウス丸め.X, 参親父)
+                            Dim 起点表現 As String = 日時_表現_起点.起点表現文字()
+                            Call 起点日時ハンドル描画(ravi, 座標マウス丸め, 起点表現)
+                    End Select
 
-                Select Case 編集モード
-                    Case 種モード編集モード.M進捗線
-                        Me.Cursor = カーソル進捗線
-                        参親父.工程要素くん.進捗くん.仮描画(ravi, 参親父)
-                        Exit Sub
-                End Select
+                    Select Case 編集モード
+                        Case 種モード編集モード.M進捗線
+                            Me.Cursor = カーソル進捗線
+                            参親父.工程要素くん.進捗くん.仮描画(ravi, 参親父)
+                            Exit Sub
+                    End Select
 
-            Case 種モード工程作図状態.起点後
+                Case 種モード工程作図状態.起点後
 
-                Select Case 編集モード
-                    Case 種モード編集モード.Jレクト図形モード
-                        座標マウス丸め = 座標.取得セル座標_図形丸め(e.Location, 参親父)
-                    ' Bars stay on the row of their first click, so the preview Y is locked to the
-                    ' start row.
-                    Case 種モード編集モード.Fバーモード
-                        座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
-                        座標マウス丸め.Y = プラ丸め座標_起点.Y
-                    Case Else
-                        座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
-                End Select
+                    Select Case 編集モード
+                        Case 種モード編集モード.Jレクト図形モード
+                            座標マウス丸め = 座標.取得セル座標_図形丸め(e.Location, 参親父)
+                        ' Bars stay on the row of their first click, so the preview Y is locked to the
+                        ' start row.
+                        Case 種モード編集モード.Fバーモード
+                            座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
+                            座標マウス丸め.Y = プラ丸め座標_起点.Y
+                        Case Else
+                            座標マウス丸め = 座標.取得セル座標_工程丸め(e.Location, 参親父)
+                    End Select
 
-                Select Case 編集モード
-                    Case 種モード編集モード.Jレクト図形モード
-                    Case Else
-                        ' プラsPos comes from the first click of マウスダウン_工程線. That click also reset
-                        ' プラ先たてよこ to 無指定, so this branch runs once per line.
-                        If プラ先たてよこ = 種モード先たてよこ.無指定 Then
+                    Select Case 編集モード
+                        Case 種モード編集モード.Jレクト図形モード
+                        Case Else
+                            ' プラsPos comes from the first click of マウスダウン_工程線. That click also reset
+                            ' プラ先たてよこ to 無指定, so this branch runs once per line.
+                            If プラ先たてよこ = 種モード先たてよこ.無指定 Then
 
-                            プラePos = e
+                                プラePos = e
 
-                            Dim 幅X As Integer
-                            Dim 幅Y As Integer
-                            Dim 図形起点X As Integer
-                            Dim 図形起点Y As Integer
-                            Dim 図形終点X As Integer
-                            Dim 図形終点Y As Integer
+                                Dim 幅X As Integer
+                                Dim 幅Y As Integer
+                                Dim 図形起点X As Integer
+                                Dim 図形起点Y As Integer
+                                Dim 図形終点X As Integer
+                                Dim 図形終点Y As Integer
 
-                            図形起点X = プラsPos.X
-                            図形起点Y = プラsPos.Y
-                            図形終点X = プラePos.X
-                            図形終点Y = プラePos.Y
+                                図形起点X = プラsPos.X
+                                図形起点Y = プラsPos.Y
+                                図形終点X = プラePos.X
+                                図形終点Y = プラePos.Y
 
-                            幅X = Math.Abs(図形終点X - 図形起点X)
-                            幅Y = Math.Abs(図形終点Y - 図形起点Y)
-                            Dim 幅合計 = 幅X + 幅Y
+                                幅X = Math.Abs(図形終点X - 図形起点X)
+                                幅Y = Math.Abs(図形終点Y - 図形起点Y)
+                                Dim 幅合計 = 幅X + 幅Y
 
-                            ' The bend direction is chosen once per line, from raw (unsnapped)
-                            ' pixels. It is decided only after the pointer has moved more than 20
-                            ' px in total, counting |dx| + |dy|. Until then no preview is drawn.
-                            ' For example, a press at (100,100) with the pointer now at (108,115)
-                            ' gives 8 + 15 = 23, and 15 > 8, so タテ先. The choice then holds until
-                            ' 工程作図状況初期化 resets it.
-                            If 幅合計 > 20 Then
-                                If 幅Y > 幅X Then
-                                    プラ先たてよこ = 種モード先たてよこ.タテ先
+                                ' The bend direction is chosen once per line, from raw (unsnapped)
+                                ' pixels. It is decided only after the pointer has moved more than 20
+                                ' px in total, counting |dx| + |dy|. Until then no preview is drawn.
+                                ' For example, a press at (100,100) with the pointer now at (108,115)
+                                ' gives 8 + 15 = 23, and 15 > 8, so タテ先. The choice then holds until
+                                ' 工程作図状況初期化 resets it.
+                                If 幅合計 > 20 Then
+                                    If 幅Y > 幅X Then
+                                        プラ先たてよこ = 種モード先たてよこ.タテ先
+                                    Else
+                                        プラ先たてよこ = 種モード先たてよこ.ヨコ先
+                                    End If
                                 Else
-                                    プラ先たてよこ = 種モード先たてよこ.ヨコ先
+                                    Exit Sub
                                 End If
-                            Else
+
+                            End If
+                    End Select
+
+
+
+                    Dim 座標作図 As 座標作図クラス = Nothing
+                    Dim pBun As 布種
+                    Select Case 編集モード
+                        Case 種モード編集モード.D工程線モード
+                            If Not セット図形と座標(座標マウス丸め, pBun, 座標作図) Then
                                 Exit Sub
                             End If
+                        Case 種モード編集モード.E点線モード
+                            pBun = 布種.接0点線
+                            If Not セット図形と座標_点線(座標マウス丸め, pBun, 座標作図) Then
+                                Exit Sub
+                            End If
+                        Case 種モード編集モード.Fバーモード
+                            pBun = 参親父.ポプリ設定.現在バー種
+                            If Not セット図形と座標_バー(座標マウス丸め, pBun, 座標作図) Then
+                                Exit Sub
+                            End If
+                        Case 種モード編集モード.Jレクト図形モード
+                            pBun = 現在挿入中図形
+                            If Not セット図形と座標_レクト(座標マウス丸め, pBun, 座標作図) Then
+                                Exit Sub
+                            End If
+                            ' The preview of the 図4バ突起M notch is the end X minus the 図4バ突起M setting ×
+                            ' 比率m2p × zoom.
+                            Select Case pBun
+                                Case 布種.図93バーチャート
+                                    座標作図.右の左X = 座標作図.終点.X - 参親父.アプリ設定.図4バ突起M * CSng(比率m2p) * ズームイチ
+                            End Select
+                    End Select
 
-                        End If
-                End Select
+                    座標作図.工程_線仮描画(ravi, マイペン_仮工程線)
+                    Select Case 編集モード
+                        Case 種モード編集モード.Jレクト図形モード
 
+                        Case Else
+                            Dim 日時_表現_起点 = 取得日時_丸め(プラ丸め座標_起点.X, 参親父)
+                            Dim 起点表現 As String = 日時_表現_起点.起点表現文字()
+                            Call 起点日時ハンドル描画(ravi, プラ丸め座標_起点, 起点表現)
 
+                            Dim 日時_表現_点 = 取得日時_丸め(座標マウス丸め.X, 参親父)
 
-                Dim 座標作図 As 座標作図クラス = Nothing
-                Dim pBun As 布種
-                Select Case 編集モード
-                    Case 種モード編集モード.D工程線モード
-                        If Not セット図形と座標(座標マウス丸め, pBun, 座標作図) Then
-                            Exit Sub
-                        End If
-                    Case 種モード編集モード.E点線モード
-                        pBun = 布種.接0点線
-                        If Not セット図形と座標_点線(座標マウス丸め, pBun, 座標作図) Then
-                            Exit Sub
-                        End If
-                    Case 種モード編集モード.Fバーモード
-                        pBun = 参親父.ポプリ設定.現在バー種
-                        If Not セット図形と座標_バー(座標マウス丸め, pBun, 座標作図) Then
-                            Exit Sub
-                        End If
-                    Case 種モード編集モード.Jレクト図形モード
-                        pBun = 現在挿入中図形
-                        If Not セット図形と座標_レクト(座標マウス丸め, pBun, 座標作図) Then
-                            Exit Sub
-                        End If
-                        ' The preview of the 図4バ突起M notch is the end X minus the 図4バ突起M setting ×
-                        ' 比率m2p × zoom.
-                        Select Case pBun
-                            Case 布種.図93バーチャート
-                                座標作図.右の左X = 座標作図.終点.X - 参親父.アプリ設定.図4バ突起M * CSng(比率m2p) * ズームイチ
-                        End Select
-                End Select
+                            Dim 日時リスト As List(Of DateTime) = 参親父.アプリ設定.休日くん.ノンシリ後の休日リスト
+                            Dim 実働日数_実働日数 As Single =
+                                取得_実働日数_マウスムーブ用_左右大事正を返す(
+                                                  日時リスト,
+                                                  日時_表現_起点,
+                                                  日時_表現_点)
 
-                座標作図.工程_線仮描画(ravi, マイペン_仮工程線)
-                Select Case 編集モード
-                    Case 種モード編集モード.Jレクト図形モード
-
-                    Case Else
-                        Dim 日時_表現_起点 = 取得日時_丸め(プラ丸め座標_起点.X, 参親父)
-                        Dim 起点表現 As String = 日時_表現_起点.起点表現文字()
-                        Call 起点日時ハンドル描画(ravi, プラ丸め座標_起点, 起点表現)
-
-                        Dim 日時_表現_点 = 取得日時_丸め(座標マウス丸め.X, 参親父)
-
-                        Dim 日時リスト As List(Of DateTime) = 参親父.アプリ設定.休日くん.ノンシリ後の休日リスト
-                        Dim 実働日数_実働日数 As Single =
-                            取得_実働日数_マウスムーブ用_左右大事正を返す(
-                                              日時リスト,
-                                              日時_表現_起点,
-                                              日時_表現_点)
-
-                        Dim 実働日数_絶対 As Single =
-                            取得_絶対日数_マウスムーブ用(
-                                              日時_表現_起点,
-                                              日時_表現_点)
+                            Dim 実働日数_絶対 As Single =
+                                取得_絶対日数_マウスムーブ用(
+                                                  日時_表現_起点,
+                                                  日時_表現_点)
 
 
-                        Dim 実働絶対表現 As String =
-                            実働日数_実働日数 & "　(" & 実働日数_絶対 & ")"
+                            Dim 実働絶対表現 As String =
+                                実働日数_実働日数 & "　(" & 実働日数_絶対 & ")"
 
-                        Dim 終点表現文字 As String = 日時_表現_点.終点表現文字 & vbCrLf & 実働絶対表現
-                        Call 終点日時ハンドル描画(ravi, 座標マウス丸め, 終点表現文字)
-                End Select
+                            Dim 終点表現文字 As String = 日時_表現_点.終点表現文字 & vbCrLf & 実働絶対表現
+                            Call 終点日時ハンドル描画(ravi, 座標マウス丸め, 終点表現文字)
+                    End Select
 
-                Call 点ハンドル描画(ravi, プラ丸め座標_起点)
-                Call 点ハンドル描画(ravi, 座標マウス丸め)
-                RaiseEvent イベント左下中上仮描画(座標マウス丸め)
+                    Call 点ハンドル描画(ravi, プラ丸め座標_起点)
+                    Call 点ハンドル描画(ravi, 座標マウス丸め)
+                    RaiseEvent イベント左下中上仮描画(座標マウス丸め)
 
-            Case 種モード工程作図状態.中点後
-                Call 点ハンドル描画(ravi, プラ丸め座標_起点)
-                Call 点ハンドル描画(ravi, プラ丸め座標_中点)
-                Call 点ハンドル描画(ravi, 座標マウス丸め)
+                Case 種モード工程作図状態.中点後
+                    Call 点ハンドル描画(ravi, プラ丸め座標_起点)
+                    Call 点ハンドル描画(ravi, プラ丸め座標_中点)
+                    Call 点ハンドル描画(ravi, 座標マウス丸め)
 
-        End Select
+            End Select
         Finally
             ravi.Dispose()
         End Try

@@ -761,58 +761,58 @@ Public Class 色線文字設定クラス
                 Exit Sub
         End Select
         Using ブラシ As New SolidBrush(ハッチ色)
-        ' Only hatch numbers 2, 3 and 4 draw dots. Any other number, such as the 1 set by ゼロ設定する,
-        ' fills the whole cell in the hatch colour.
-        Select Case ハッチ番号
-            Case 2
-                点幅 = ドット2
-                点ピッチ = 点幅 * (ピッチ2 ^ 0.5)
-            Case 3
-                点幅 = ドット3
-                点ピッチ = 点幅 * (ピッチ3 ^ 0.5)
-            Case 4
-                点幅 = ドット4
-                点ピッチ = 点幅 * (ピッチ4 ^ 0.5)
-            Case Else
-                g.FillRectangle(ブラシ, レクト)
-                Exit Sub
-        End Select
-        ' ドット2 to ドット4 and ピッチ2 to ピッチ4 must be above zero. A zero pitch never advances 点X or 点Y,
-        ' and the loops below never end.
-        Dim 左 As Single = レクト.Left
-        Dim 上 As Single = レクト.Top
-        Dim 右 As Single = レクト.Right
-        Dim 下 As Single = レクト.Bottom
-        Dim w As Single = レクト.Width
-        Dim h As Single = レクト.Height
-        Dim 点X As Single = 左 + 点ピッチ / 2
-        Dim 点Y As Single = 上 + 点ピッチ / 2
-        Dim rowF As Integer = 0
-        Dim 右点X As Single = 右 - 点幅
-        Dim ハーフ点 As Single = 点ピッチ / 2
-        ' Rows are half a pitch apart and every other row is shifted half a pitch right, giving a
-        ' staggered grid. The loop bounds keep each dot wholly inside レクト.
-        Do While 点Y < 下 - 点幅
-            点X = 左
-            ' rowF flips before the first row, so the first row is the shifted one.
-            If rowF = 1 Then
-                rowF = 0
-            Else
-                rowF = 1
-            End If
-            Do While 点X < 右点X
+            ' Only hatch numbers 2, 3 and 4 draw dots. Any other number, such as the 1 set by ゼロ設定する,
+            ' fills the whole cell in the hatch colour.
+            Select Case ハッチ番号
+                Case 2
+                    点幅 = ドット2
+                    点ピッチ = 点幅 * (ピッチ2 ^ 0.5)
+                Case 3
+                    点幅 = ドット3
+                    点ピッチ = 点幅 * (ピッチ3 ^ 0.5)
+                Case 4
+                    点幅 = ドット4
+                    点ピッチ = 点幅 * (ピッチ4 ^ 0.5)
+                Case Else
+                    g.FillRectangle(ブラシ, レクト)
+                    Exit Sub
+            End Select
+            ' ドット2 to ドット4 and ピッチ2 to ピッチ4 must be above zero. A zero pitch never advances 点X or 点Y,
+            ' and the loops below never end.
+            Dim 左 As Single = レクト.Left
+            Dim 上 As Single = レクト.Top
+            Dim 右 As Single = レクト.Right
+            Dim 下 As Single = レクト.Bottom
+            Dim w As Single = レクト.Width
+            Dim h As Single = レクト.Height
+            Dim 点X As Single = 左 + 点ピッチ / 2
+            Dim 点Y As Single = 上 + 点ピッチ / 2
+            Dim rowF As Integer = 0
+            Dim 右点X As Single = 右 - 点幅
+            Dim ハーフ点 As Single = 点ピッチ / 2
+            ' Rows are half a pitch apart and every other row is shifted half a pitch right, giving a
+            ' staggered grid. The loop bounds keep each dot wholly inside レクト.
+            Do While 点Y < 下 - 点幅
+                点X = 左
+                ' rowF flips before the first row, so the first row is the shifted one.
                 If rowF = 1 Then
-                    ' A shifted dot that would cross the right edge is dropped, not clipped.
-                    If 点X + ハーフ点 < 右点X Then
-                        g.FillEllipse(ブラシ, 点X + ハーフ点, 点Y, 点幅, 点幅)
-                    End If
+                    rowF = 0
                 Else
-                    g.FillEllipse(ブラシ, 点X, 点Y, 点幅, 点幅)
+                    rowF = 1
                 End If
-                点X = 点X + 点ピッチ
+                Do While 点X < 右点X
+                    If rowF = 1 Then
+                        ' A shifted dot that would cross the right edge is dropped, not clipped.
+                        If 点X + ハーフ点 < 右点X Then
+                            g.FillEllipse(ブラシ, 点X + ハーフ点, 点Y, 点幅, 点幅)
+                        End If
+                    Else
+                        g.FillEllipse(ブラシ, 点X, 点Y, 点幅, 点幅)
+                    End If
+                    点X = 点X + 点ピッチ
+                Loop
+                点Y = 点Y + ハーフ点
             Loop
-            点Y = 点Y + ハーフ点
-        Loop
         End Using
     End Sub
     ''' <summary>
