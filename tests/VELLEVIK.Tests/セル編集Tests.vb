@@ -213,7 +213,7 @@ Public Class セル編集Tests
             選ぶ(画面, 左, 2, 3)
             ダイアログに答えて実行(Sub() 画面.字ボ3色.PerformClick(), 色で(Color.Blue))
             Assert.Equal(Color.Blue, 親.指定セル左(2, 3).文字書式.文字色)
-            ' 文字書式のダイアログ（C-9）と行の文字設定（C-19）
+            ' 文字書式のダイアログと行の文字設定
             ダイアログに答えて実行(Sub() 画面.ToolStripMenuItem47.PerformClick(), で押す(Of ダイアログプロパティ_テキスト情報)(Sub(d) d.Nフォント倍率.Value = 200, Function(d) d.BOKボタン))
             Assert.Equal(200, 親.指定セル左(2, 3).文字書式.倍率)
             選ぶ(画面, 左, 0, 6)
@@ -293,7 +293,7 @@ Public Class セル編集Tests
             Assert.Equal(行数, 工程.下行リスト.Count)
             Assert.Equal("線の行", 文字(画面, 左, 1, 線の行))
             Assert.Equal(線の行, 工程.布袋リスト.Single().日時行列範囲くん.整数起点行)
-            ' 列メニューの後ろ倒し（C-26）：線の始まる日の列を選ぶと、線は選んだ実働日数だけ後ろへ移る
+            ' 列メニューの後ろ倒し：線の始まる日の列を選ぶと、線は選んだ実働日数だけ後ろへ移る
             Dim 始日 = 工程.布袋リスト.Single().日時行列範囲くん.起算日.デートタイム
             Dim 始列 = 工程.中列リスト.FindIndex(Function(c) c.起算日.判定同一日(始日))
             選ぶ(画面, 列見出し, 始列, 0)
