@@ -221,7 +221,7 @@ a1:
 
     ''' <summary>
     ''' Both branches assign all four text flags and all four hatch colours, so earlier values never
-    ''' survive. The dialog's return value is not checked, so 白黒にする is read however the dialog was
+    ''' survive. The dialog's return value is not checked, so カラフルにする is read however the dialog was
     ''' closed.
     ''' </summary>
     Private Sub 呼出コマンド_好みの分かれる設定()
@@ -232,7 +232,7 @@ a1:
         ' redrawn.
         If プラ今回ゼロ工程作成中です Then
         Else
-            If あ.白黒にする Then
+            If あ.カラフルにする Then
                 プラ親父.色線文字くん.日曜文字黒くする = False
                 プラ親父.色線文字くん.指定休日文字黒くする = False
                 プラ親父.色線文字くん.日曜稼働日文字黒くする = False

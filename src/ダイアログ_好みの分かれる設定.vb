@@ -3,7 +3,7 @@ Public Class ダイアログ_好みの分かれる設定
     Public 工程線太さ As 宣言.種線アプリ選択 = 宣言.種線アプリ選択.D中線
     Public バー形状 As 宣言.布種 = 宣言.布種.図94角矢
     Public 接続線形状 As Integer = 1
-    Public 白黒にする As Boolean = False
+    Public カラフルにする As Boolean = False
     Public 参親父 As 親父クラス
     ''' <summary>
     ''' Shows the parent's current settings on the radio buttons. Nothing is written back until
@@ -86,7 +86,7 @@ Public Class ダイアログ_好みの分かれる設定
             Case R接続波線.Checked
                 参親父.ポプリ設定.オプ要注意_点線波線にする = 1
         End Select
-        白黒にする = R休日カラフル.Checked
+        カラフルにする = R休日カラフル.Checked
 
         Me.Close()
     End Sub
