@@ -201,7 +201,7 @@ Partial Public Class _MForm
             Dim コピー前ファイルパス As String = プラ親父.現在ファイルフルパス
             ファイルコマンド実行_バックアップコピー_上書時(コピー前ファイルパス)
         End If
-        画面更新_コマンド文字更新("工程表を保存しました")
+        If r Then 画面更新_コマンド文字更新("工程表を保存しました")
 
         ' The save result is returned whatever happens with the backup.
         Return r
@@ -211,8 +211,12 @@ Partial Public Class _MForm
         Dim ファイルクラス As New FSOクラス
         Dim su As Boolean
         su = ファイルクラス.現在ファイル保存_親父だけ(プラ親父)
-        If su Then プラ親父.編集されました = False
-        画面更新_コマンド文字更新("工程表を保存しました")
+        If su Then
+            プラ親父.編集されました = False
+            画面更新_コマンド文字更新("工程表を保存しました")
+        Else
+            MsgBox("保存できませんでした")
+        End If
         Return su
     End Function
     ''' <summary>

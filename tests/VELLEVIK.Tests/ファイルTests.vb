@@ -184,6 +184,7 @@ Public Class ファイルTests
             File.Delete(環境)
             Dim 文 = メッセージに答えて実行(Sub() 画面.終了ToolStripMenuItem.PerformClick(), Function(s) If(s.Contains("変更を保存"), 答え, MsgBoxResult.Ok))
             Assert.Contains("データの変更を保存しますか?", 文)
+            Assert.Equal(フォルダが塞ぐ, 文.Contains("保存できませんでした"))
             Assert.Equal(保存される, File.Exists(Path.Combine(フォルダ, "閉じる.HTE")))
             Assert.Equal(閉じる, 画面.IsDisposed)
             Assert.Equal(Not 保存される, 画面.プラ親父.編集されました)
