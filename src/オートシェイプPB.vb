@@ -1776,6 +1776,7 @@ NEXTMOHOU2:
         コピー布袋たちクラス = 拡張.深コピ(Of 布袋たちクラス)(クリップボード布袋リスト)
 
         Dim ok = fso2.ファイル保存_クリップボード布袋達リスト(ファイルフルパス, コピー布袋たちクラス)
+        If Not ok Then MsgBox("ファイルの保存に失敗しました。") : Exit Sub
         ' After saving to the shared file, the in-memory clipboard is set to Nothing below, so a
         ' later paste must load from the file.
         MsgBox("選択図形を工程さんの共有メモリにコピーしました" & vbCrLf _

@@ -206,7 +206,7 @@ Public Class ダイアログ_休日設定
         Try
             Dim 深 As 休日クラス = 参親父.アプリ設定.休日くん.深コピ
             Dim 成否 As Boolean = FSO.ファイル保存_カレンダー(ファイル名, 深)
-            MsgBox("休日設定を名前をつけてファイルに保存しました")
+            If 成否 Then MsgBox("休日設定を名前をつけてファイルに保存しました") Else MsgBox("ファイルの保存に失敗しました。")
         Catch ex As Exception
             MsgBox("ファイルの保存に失敗しました。")
         End Try
