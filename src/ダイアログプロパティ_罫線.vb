@@ -205,8 +205,8 @@ Public Class ダイアログプロパティ_罫線
     End Sub
     ''' <summary>
     ''' Each call overwrites the chosen edge in 罫線くん with the current line style, or with Aなし (line
-    ''' removed) when 有無指定 is 0, so pressing the same edge again does not clear it. While the style is still
-    ''' Z規定値, nothing is stored.
+    ''' removed) when 有無指定 is 0, so pressing the same edge again does not clear it. While the
+    ''' style is still Z規定値, nothing is stored.
     ''' </summary>
     Public Sub 罫線ボタン切り替え(罫線位置 As 宣言.種罫線位置, Optional 有無指定 As Integer = -1)
         If パブ線種 = 宣言.種線アプリ選択.Z規定値 Then

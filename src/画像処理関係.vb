@@ -60,8 +60,8 @@ Module 画像処理関係
                     Using graph As Graphics = Graphics.FromImage(DestinationBitmap)
                         graph.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
                         graph.DrawImage(Gazo, swn)
-                End Using
-                Return DestinationBitmap
+                    End Using
+                    Return DestinationBitmap
                 End Using
             End Using
         Catch ex As Exception
