@@ -47,15 +47,14 @@ Public Class タイトル枠クラス
     End Sub
 
     ''' <summary>
-    ''' For メイン枠 this reads this object's own メイン枠 field. Drawing and setting text go through the
-    ''' caller's 親メイン instead.
+    ''' For メイン枠 this reads the document's 表紙くん.親メイン枠, where drawing and setting text go too.
     ''' </summary>
-    Public Function 取得文字情報(ByVal 仮列 As Integer, ByVal 仮行 As Integer) As テキスト情報クラス
+    Public Function 取得文字情報(ByVal 仮列 As Integer, ByVal 仮行 As Integer, ByRef 引親父 As 親父クラス) As テキスト情報クラス
         Select Case 属性
             Case 宣言.種タイトル枠種別.ハンコ枠
                 Return ハンコ枠.取得文字情報(仮列, 仮行)
             Case 宣言.種タイトル枠種別.メイン枠
-                Return メイン枠.取得文字情報(仮列, 仮行)
+                Return 引親父.表紙くん.親メイン枠.取得文字情報(仮列, 仮行)
             Case 宣言.種タイトル枠種別.上項目枠
                 Return 上下枠.取得文字情報(仮列, 仮行)
             Case 宣言.種タイトル枠種別.単枠

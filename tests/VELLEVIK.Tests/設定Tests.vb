@@ -316,6 +316,33 @@ Public Class 設定Tests
     End Sub
 
     ''' <summary>
+    ''' タイトル枠の文字書式：メイン枠のセルは、表紙に残るその書式から始まる
+    ''' </summary>
+    <Fact>
+    Public Sub タイトル枠_メイン枠の文字書式は表紙の書式から始まる()
+        Using 画面 = メイン画面を作る()
+            画面.プラ親父.表紙くん.親メイン枠.中央.文字書式.文字色 = Color.Red
+            Dim 始めの色 As Color = Color.Empty
+            ダイアログに答えて実行(Sub() 押す(画面.p1下),
+                Sub(f)
+                    If TypeOf f Is タイトル枠編集ダイアログ Then
+                        Dim 編集 = CType(f, タイトル枠編集ダイアログ)
+                        f.BeginInvoke(Sub()
+                                          編集.DGV下.ClearSelection()
+                                          編集.DGV下(0, 1).Selected = True
+                                          編集.T文字書式2.PerformClick()
+                                          f.Close()
+                                      End Sub)
+                    Else
+                        始めの色 = CType(f, ダイアログプロパティ_テキスト情報).中間テキスト情報.文字色
+                        f.Close()
+                    End If
+                End Sub)
+            Assert.Equal(Color.Red, 始めの色)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' J-1 元に戻す／やり直し：三度の行の追加を三度取り消すと起動直後の工程表に戻りボタンが止まり、三度やり直すとまた足す。
     ''' 取り消しの後の新しい一手は、次の取り消しで消える
     ''' </summary>
