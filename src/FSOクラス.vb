@@ -548,12 +548,34 @@ DialogResult.OK Then
             'デシリアライズ　 復元
             Dim bf As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter =
                 New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+            bf.Binder = New 読込型限定バインダー
             obj = DirectCast(bf.Deserialize(f), Object)
             'ファイルを閉じる
             f.Close()
         End Using
         Return obj
     End Function
+    ''' <summary>
+    ''' Lets LoadFromBinaryFile make only this program's own types and the framework types that its
+    ''' files hold; any other type in a file stops the read with a SerializationException.
+    ''' </summary>
+    Private Class 読込型限定バインダー
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Private Shared ReadOnly 許す型 As Type() = {GetType(String), GetType(Date), GetType(List(Of )), GetType(Color), GetType(Point), GetType(Bitmap)}
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            Dim 型 As Type = Type.GetType(typeName & ", " & assemblyName, True)
+            If 許す(型) Then Return 型
+            Throw New System.Runtime.Serialization.SerializationException("読み込めない型です：" & typeName)
+        End Function
+        Private Shared Function 許す(型 As Type) As Boolean
+            If 型.IsArray Then Return 許す(型.GetElementType())
+            If 型.IsGenericType Then
+                If Not 型.GetGenericArguments().All(AddressOf 許す) Then Return False
+                型 = 型.GetGenericTypeDefinition()
+            End If
+            Return 型.Assembly Is GetType(FSOクラス).Assembly OrElse 型.IsPrimitive OrElse 許す型.Contains(型)
+        End Function
+    End Class
     Public Shared Function SaveToBinaryFile(ByVal obj As Object, ByVal path As String) As Boolean
         Try
             '親フォルダが存在してないと、エラーに成ることを告げる

@@ -129,6 +129,20 @@ Public Class ファイルTests
     End Sub
 
     ''' <summary>
+    ''' 工程表や設定のファイルは、このプログラムの型と、そのファイルが持つ型（色・画像など）だけで読む。ほかの型があれば読まずに止める
+    ''' </summary>
+    <Fact>
+    Public Sub ファイルの読込はほかの型を作らない()
+        Dim パス As String = Path.Combine(フォルダ, "ほかの型.HTE")
+        FSOクラス.SaveToBinaryFile(New Specialized.StringCollection From {"工程表"}, パス)
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Function() FSOクラス.LoadFromBinaryFile(パス))
+        Dim 親父 As New 親父クラス()
+        親父.画像追加してIDを返す(New Bitmap(4, 4))
+        FSOクラス.SaveToBinaryFile(親父, パス)
+        Assert.IsType(Of Bitmap)(CType(FSOクラス.LoadFromBinaryFile(パス), 親父クラス).画像リスト(0).画像フル)
+    End Sub
+
+    ''' <summary>
     ''' 起動時の「スタートします」ダイアログ：最近使ったファイルの一覧をダブルクリックするとそのファイルを開く
     ''' </summary>
     <Theory>
